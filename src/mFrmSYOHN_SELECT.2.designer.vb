@@ -1,0 +1,52 @@
+Partial Class mFrmSYOHN_SELECT
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblTITLE As System.Windows.Forms.Label
+    Friend WithEvents dgvBody As System.Windows.Forms.DataGridView
+    Friend WithEvents CntFP As cntFkeyPanel86.cntFkeyPanel86
+    Friend WithEvents lbl部門 As System.Windows.Forms.Label
+    Friend WithEvents lbl部門から As System.Windows.Forms.Label
+    Friend WithEvents txt部門F As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl部門名F As System.Windows.Forms.Label
+    Friend WithEvents txt部門T As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl部門名T As System.Windows.Forms.Label
+    Friend WithEvents lblメーカー As System.Windows.Forms.Label
+    Friend WithEvents lblメーカーから As System.Windows.Forms.Label
+    Friend WithEvents txtメーカーF As NnsTextBox.NnsTextBox
+    Friend WithEvents lblメーカー名F As System.Windows.Forms.Label
+    Friend WithEvents txtメーカーT As NnsTextBox.NnsTextBox
+    Friend WithEvents lblメーカー名T As System.Windows.Forms.Label
+    Friend WithEvents lblクラス As System.Windows.Forms.Label
+    Friend WithEvents lblクラスから As System.Windows.Forms.Label
+    Friend WithEvents txtクラスF As NnsTextBox.NnsTextBox
+    Friend WithEvents txtクラスT As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl登録日付 As System.Windows.Forms.Label
+    Friend WithEvents lbl登録日付から As System.Windows.Forms.Label
+    Friend WithEvents txt登録日付F As NnsTextBox.NnsTextBox
+    Friend WithEvents txt登録日付T As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl棚番号 As System.Windows.Forms.Label
+    Friend WithEvents lbl棚番号から As System.Windows.Forms.Label
+    Friend WithEvents txt棚番号F As NnsTextBox.NnsTextBox
+    Friend WithEvents txt棚番号T As NnsTextBox.NnsTextBox
+    Friend WithEvents lblクラス名F As System.Windows.Forms.Label
+    Friend WithEvents lblクラス名T As System.Windows.Forms.Label
+    Friend WithEvents lbl店舗 As System.Windows.Forms.Label
+    Friend WithEvents txt店舗 As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl店舗名 As System.Windows.Forms.Label
+    Friend WithEvents cbo店舗 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo部門F As System.Windows.Forms.ComboBox
+    Friend WithEvents cboメーカーF As System.Windows.Forms.ComboBox
+    Friend WithEvents cboクラスF As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo部門T As System.Windows.Forms.ComboBox
+    Friend WithEvents cboメーカーT As System.Windows.Forms.ComboBox
+    Friend WithEvents cboクラスT As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl商品名 As System.Windows.Forms.Label
+    Friend WithEvents txt商品名 As NnsTextBox.NnsTextBox
+    Friend WithEvents gbx検索方法 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbn部分一致 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn前方一致 As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlHead As System.Windows.Forms.Panel
+    Friend WithEvents lblMemo1 As System.Windows.Forms.Label
+    Friend WithEvents txt商品番号 As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl商品番号 As System.Windows.Forms.Label
+End Class
