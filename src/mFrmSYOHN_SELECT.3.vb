@@ -104,8 +104,8 @@ Partial Public Class mFrmSYOHN_SELECT
 
                         ' The byte limit and MaxLength take the same configured number. Keep them
                         ' in step when changing either one.
-                        txt店舗.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txt店舗.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        txt店舗.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txt店舗.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
                         ' Tag carries the row number of its Case. Both boxes of a range share the
                         ' same number, so either box identifies its row.
@@ -185,15 +185,15 @@ Partial Public Class mFrmSYOHN_SELECT
                         txt部門T.Text = CStr(gudt項目Data(j).mlngInitTo)                                '初期値の設定
                         cbo部門T.Text = CStr(gudt項目Data(j).mlngInitTo)                                '初期値の設定
 
-                        txt部門F.WelvolorDefault = CStr(gudt項目Data(j).mlngInitFrom)                         'デフォルト値
-                        txt部門T.WelvolorDefault = CStr(gudt項目Data(j).mlngInitTo)                           'デフォルト値
-                        txt部門F.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txt部門T.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txt部門F.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
-                        txt部門T.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        txt部門F.NnsDefault = CStr(gudt項目Data(j).mlngInitFrom)                         'デフォルト値
+                        txt部門T.NnsDefault = CStr(gudt項目Data(j).mlngInitTo)                           'デフォルト値
+                        txt部門F.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txt部門T.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txt部門F.MaxLength = gudt項目Data(j).mintNnsMaxByte
+                        txt部門T.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
-                        cbo部門F.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
-                        cbo部門T.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        cbo部門F.MaxLength = gudt項目Data(j).mintNnsMaxByte
+                        cbo部門T.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
                         txt部門F.Tag = 2
                         txt部門T.Tag = 2
@@ -262,13 +262,13 @@ Partial Public Class mFrmSYOHN_SELECT
                         txtメーカーT.Text = CStr(gudt項目Data(j).mlngInitTo)                             '初期値の設定
                         cboメーカーT.Text = CStr(gudt項目Data(j).mlngInitTo)                             '初期値の設定
 
-                        txtメーカーF.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txtメーカーT.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txtメーカーF.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
-                        txtメーカーT.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        txtメーカーF.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txtメーカーT.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txtメーカーF.MaxLength = gudt項目Data(j).mintNnsMaxByte
+                        txtメーカーT.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
-                        cboメーカーF.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
-                        cboメーカーT.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        cboメーカーF.MaxLength = gudt項目Data(j).mintNnsMaxByte
+                        cboメーカーT.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
                         txtメーカーF.Tag = 3
                         txtメーカーT.Tag = 3
@@ -336,12 +336,12 @@ Partial Public Class mFrmSYOHN_SELECT
                         txtクラスT.Text = CStr(gudt項目Data(j).mlngInitTo)                               '初期値の設定
                         cboクラスT.Text = CStr(gudt項目Data(j).mlngInitTo)                               '初期値の設定
 
-                        txtクラスF.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txtクラスT.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txtクラスF.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
-                        cboクラスF.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
-                        txtクラスT.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
-                        cboクラスT.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        txtクラスF.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txtクラスT.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txtクラスF.MaxLength = gudt項目Data(j).mintNnsMaxByte
+                        cboクラスF.MaxLength = gudt項目Data(j).mintNnsMaxByte
+                        txtクラスT.MaxLength = gudt項目Data(j).mintNnsMaxByte
+                        cboクラスT.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
 
                         txtクラスF.Tag = 4
@@ -398,10 +398,10 @@ Partial Public Class mFrmSYOHN_SELECT
                         txt登録日付F.Text = CStr(gudt項目Data(j).mlngInitFrom)                           '初期値の設定
                         txt登録日付T.Text = CStr(gudt項目Data(j).mlngInitTo)                             '初期値の設定
 
-                        txt登録日付F.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txt登録日付T.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txt登録日付F.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
-                        txt登録日付T.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        txt登録日付F.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txt登録日付T.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txt登録日付F.MaxLength = gudt項目Data(j).mintNnsMaxByte
+                        txt登録日付T.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
                         txt登録日付F.Tag = 5
                         txt登録日付T.Tag = 5
@@ -452,10 +452,10 @@ Partial Public Class mFrmSYOHN_SELECT
 
                         txt棚番号F.Text = CStr(gudt項目Data(j).mlngInitFrom)                             '初期値の設定
                         txt棚番号T.Text = CStr(gudt項目Data(j).mlngInitTo)                               '初期値の設定
-                        txt棚番号F.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txt棚番号T.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txt棚番号F.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
-                        txt棚番号T.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        txt棚番号F.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txt棚番号T.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txt棚番号F.MaxLength = gudt項目Data(j).mintNnsMaxByte
+                        txt棚番号T.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
 
                         txt棚番号F.Tag = 6
@@ -494,8 +494,8 @@ Partial Public Class mFrmSYOHN_SELECT
                         ' The product name always starts empty, whatever initial value the
                         ' configuration holds.
                         txt商品名.Text = Nothing                                                   '初期値の設定
-                        txt商品名.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txt商品名.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        txt商品名.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txt商品名.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
                         txt商品名.Tag = 7
                         If intStartLine > txt商品名.Top Then intStartLine = txt商品名.Top
@@ -533,8 +533,8 @@ Partial Public Class mFrmSYOHN_SELECT
                         txt商品番号.Text = CStr(gudt項目Data(j).mlngInitFrom)                       '初期値の設定
                         lbl商品番号Memo.Text = gudt項目Data(j).mstrNoteContents.Trim                      '初期表示
 
-                        txt商品番号.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txt商品番号.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        txt商品番号.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txt商品番号.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
                         txt商品番号.Tag = 8
                         If intStartLine > txt商品番号.Top Then intStartLine = txt商品番号.Top
@@ -589,10 +589,10 @@ Partial Public Class mFrmSYOHN_SELECT
                         txt価格F.Text = gudt項目Data(j).mlngInitFrom.ToString("#,###,##0")          '初期値の設定
                         txt価格T.Text = gudt項目Data(j).mlngInitTo.ToString("#,###,##0")            '初期値の設定
 
-                        txt価格F.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txt価格T.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txt価格F.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
-                        txt価格T.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        txt価格F.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txt価格T.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txt価格F.MaxLength = gudt項目Data(j).mintNnsMaxByte
+                        txt価格T.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
 
                         txt価格F.Tag = 9
@@ -644,10 +644,10 @@ Partial Public Class mFrmSYOHN_SELECT
                         txtレポートF.Text = CStr(gudt項目Data(j).mlngInitFrom)                             '初期値の設定
                         txtレポートT.Text = CStr(gudt項目Data(j).mlngInitTo)                               '初期値の設定
 
-                        txtレポートF.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txtレポートT.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txtレポートF.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
-                        txtレポートT.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        txtレポートF.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txtレポートT.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txtレポートF.MaxLength = gudt項目Data(j).mintNnsMaxByte
+                        txtレポートT.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
                         ' The report row's Tag comes from C_レポート, not from the literal Case number
                         ' that the other rows use.
@@ -692,8 +692,8 @@ Partial Public Class mFrmSYOHN_SELECT
                         ' configured initial value is therefore what the box finally shows.
                         txtSiire_CD.Text = CStr(gudt項目Data(j).mlngInitFrom)                       '初期値の設定
 
-                        txtSiire_CD.WelvolorMaxByte = gudt項目Data(j).mintWelvolorMaxByte
-                        txtSiire_CD.MaxLength = gudt項目Data(j).mintWelvolorMaxByte
+                        txtSiire_CD.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
+                        txtSiire_CD.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
                         txtSiire_CD.Tag = 11
                     Else

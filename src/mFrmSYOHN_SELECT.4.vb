@@ -149,7 +149,7 @@ Partial Public Class mFrmSYOHN_SELECT
         stDATA = "商品マスター(SYOHN)" & vbCrLf
 
         ' The title line is the only write passed False. Header and data rows pass True.
-        If gobjCommDB.pfcCSV_Write_Item(gstrPGMID, False, stDATA) Then
+        If gobjCommDB.pfcCSV_Write_Item(mstrPGMID, False, stDATA) Then
             If fncCSV_Write_Title() Then
                 fncCSV_Write_Head = True
             Else
@@ -172,7 +172,7 @@ Partial Public Class mFrmSYOHN_SELECT
                 "BKUBN1,BKUBN2,ZKUBN,MKUBN,GENKARITU,IKUBN,SYOKA,ISIIRE,KRRKI," & _
                 "KYKF,PBAISU,URITAX,SIRTAX,TAXNO,NBRITU,NBSDATE,NBEDATE,NKUBN1,NKUBN2,ZONE"
 
-        If gobjCommDB.pfcCSV_Write_Item(gstrPGMID, True, stDATA) Then
+        If gobjCommDB.pfcCSV_Write_Item(mstrPGMID, True, stDATA) Then
             fncCSV_Write_Title = True
         Else
             Call gobjCommDB.FncGET_MSG(20, 0)
@@ -216,7 +216,7 @@ Partial Public Class mFrmSYOHN_SELECT
                 stDATA = stDATA & dr(intCnt).ToString & ","
             Next
 
-            If gobjCommDB.pfcCSV_Write_Item(gstrPGMID, True, stDATA) Then
+            If gobjCommDB.pfcCSV_Write_Item(mstrPGMID, True, stDATA) Then
             Else
                 Call gobjCommDB.FncGET_MSG(20, 0)
                 MsgBox("ＣＳＶ書込み　" & gobjCommDB.mstrMsg_1, _

@@ -59,8 +59,8 @@ Partial Public Class mFrmSYOHN_SELECT
             lngUkinFrom = CLng(txt価格F.Text.Replace(",", ""))
             lngUkinTo = CLng(txt価格T.Text.Replace(",", ""))
 
-            lngTeikaFrom = gudt項目Data(I項目定数.C_価格).mlngInitFrom
-            lngTeikaTo = gudt項目Data(I項目定数.C_価格).mlngInitTo
+            lngTeikaFrom = gudt項目Data(C_価格).mlngInitFrom
+            lngTeikaTo = gudt項目Data(C_価格).mlngInitTo
 
             ' TEIKA is used when the list price option is checked, otherwise UKINS.
             strPrice = IIf(rbn定価.Checked = True, "A.TEIKA", "A.UKINS").ToString
@@ -516,7 +516,7 @@ Partial Public Class mFrmSYOHN_SELECT
                 intRet = CInt(objOraRd(0))
             End If
         Catch ex As Exception
-            gobjCommDB.psbログ出力ERR(gstrPGMID, strSQL, Nothing)
+            gobjCommDB.psbログ出力ERR(mstrPGMID, strSQL, Nothing)
             ' -1 marks a failure, distinct from 0 matches.
             intRet = -1
         End Try

@@ -1444,7 +1444,7 @@ Partial Class mFrmSYOHN_SELECT
         'mFrmSYOHN_SELECT
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(796, 700)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblMemo1)
