@@ -468,6 +468,9 @@ Partial Public Class mFrmSYOHN_SELECT
 
         rbn対象.Checked = True          '選択処理対象
 
+        '初期表示フォーカス
+        If mTxtBox IsNot Nothing Then mTxtBox.Focus()
+
         ' Mode 1 replaces the defaults set just above with "not targeted" and partial match, and
         ' puts the cursor on the product name.
         If gintNewMode = 1 Then

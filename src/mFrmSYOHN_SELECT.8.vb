@@ -300,14 +300,14 @@ Partial Public Class mFrmSYOHN_SELECT
         Dim intIndex As Integer
         For intIndex = 0 To dgvBody.RowCount - 1 Step 1
             ' Clears the SEL checkboxes that subOutData_Set reads in multi-select mode.
-            dgvBody.Rows(intIndex).Cells("SEL").Value = CF_OFF
+            dgvBody.Rows(intIndex).Cells("SEL").Value = CBool(CF_OFF)
         Next
     End Sub
     Private Sub subProc_全対象()
         Dim intIndex As Integer
         For intIndex = 0 To dgvBody.RowCount - 1 Step 1
             ' Sets the SEL checkboxes that subOutData_Set reads in multi-select mode.
-            dgvBody.Rows(intIndex).Cells("SEL").Value = CF_ON
+            dgvBody.Rows(intIndex).Cells("SEL").Value = CBool(CF_ON)
         Next
     End Sub
     Private Function fcGet_Exec() As Boolean
@@ -340,8 +340,8 @@ Partial Public Class mFrmSYOHN_SELECT
 
             '追加（再検索時、複数選択で検索後単数選択処理時、一覧が出てしまう件の対応）
             If mblnMultiSelect = False Then
-                ' Width 0 hides the SEL checkbox column in single-select mode.
-                dgvBody.Columns("SEL").Width = 0
+                ' The SEL checkbox column is hidden in single-select mode.
+                dgvBody.Columns("SEL").Visible = False
                 dgvBody.Columns("BUMON").Width = 60
                 dgvBody.Columns("CLASSE").Width = 60
                 dgvBody.Columns("URITAX").Width = 48  '単数選択か仕入マスタメンテと呼び出し元によっては価格割引
@@ -425,7 +425,7 @@ Partial Public Class mFrmSYOHN_SELECT
                 '複数選択の場合の処理
                 ReDim Preserve mudtOutSYOHN(j)
                 intRowCount = j
-                If CInt(dgvBody.Rows(i).Cells("SEL").Value) = CF_ON Then
+                If CBool(dgvBody.Rows(i).Cells("SEL").EditedFormattedValue) Then
                     mudtOutSYOHN(intRowCount).lngCD = CLng(dgvBody.Rows(i).Cells("CD").Value)
                     mudtOutSYOHN(intRowCount).strSYOHNNM = CStr(dgvBody.Rows(i).Cells("SYOHNNM").Value)
                     mudtOutSYOHN(intRowCount).intBUMON = CInt(dgvBody.Rows(i).Cells("BUMON").Value)

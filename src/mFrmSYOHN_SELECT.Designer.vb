@@ -1309,7 +1309,7 @@ Partial Class mFrmSYOHN_SELECT
         BUMONCellStyle.NullValue = Nothing
         Me.Bumon.DefaultCellStyle = BUMONCellStyle
         Me.Bumon.HeaderText = "部門"
-        Me.Bumon.Name = "Bumon"
+        Me.Bumon.Name = "BUMON"
         Me.Bumon.ReadOnly = True
         Me.Bumon.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Bumon.Width = 50
@@ -1335,7 +1335,7 @@ Partial Class mFrmSYOHN_SELECT
         CLASSECellStyle.Format = "#0"
         Me.Classe.DefaultCellStyle = CLASSECellStyle
         Me.Classe.HeaderText = "ｸﾗｽ"
-        Me.Classe.Name = "Classe"
+        Me.Classe.Name = "CLASSE"
         Me.Classe.ReadOnly = True
         Me.Classe.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Classe.Width = 40
@@ -1349,7 +1349,7 @@ Partial Class mFrmSYOHN_SELECT
         DKINCellStyle.NullValue = Nothing
         Me.Dkin.DefaultCellStyle = DKINCellStyle
         Me.Dkin.HeaderText = "原単価"
-        Me.Dkin.Name = "Dkin"
+        Me.Dkin.Name = "DKIN"
         Me.Dkin.ReadOnly = True
         Me.Dkin.Width = 70
         '
