@@ -405,7 +405,7 @@ Partial Public Class mFrmSYOHN_SELECT
 
     Private Sub cboクラスT_SelectionChangeCommited(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboクラスT.SelectionChangeCommitted
 
-        With gdtbClass.Rows(cboクラスF.SelectedIndex)
+        With gdtbClass.Rows(cboクラスT.SelectedIndex)
 
             ' ドロップダウンの都合上、表示位置とサイズを調整する
             With cboクラスT
