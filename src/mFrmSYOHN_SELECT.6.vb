@@ -278,7 +278,7 @@ Partial Public Class mFrmSYOHN_SELECT
         With gFrmMs_Get
             Dim strVer As String
 
-            strVer = Replace(.ProductVersion, ".", "")
+            strVer = Replace(Diagnostics.FileVersionInfo.GetVersionInfo(.GetType().Assembly.Location).ProductVersion, ".", "")
 
             ' The sort flags are handed on only for versions of 2000 or more; below that,
             ' gFrmMs_Get keeps its own values.

@@ -4,7 +4,8 @@ Public Class LookupTests
         Dim frm = Dialog.Open()
         Try
             Dim listed = Dialog.Press(frm.txt部門F, Keys.Home, Function(cds) 20)
-            Assert.Equal({10L, 11L, 12L, 20L, 21L}, listed.Single().OrderBy(Function(cd) cd))
+            ' 部門 are listed by name (999-104 = 1): おむつ 21 first.
+            Assert.Equal({21L, 20L, 11L, 10L, 12L}, listed.Single())
             Assert.Equal("20", frm.txt部門F.Text)
             Assert.Equal("洗剤", frm.lbl部門名F.Text)
         Finally
