@@ -1271,7 +1271,7 @@ Partial Class mFrmSYOHN_SELECT
         Me.lblMemo1.ForeColor = System.Drawing.Color.Blue
         Me.lblMemo1.Location = New System.Drawing.Point(4, 580)
         Me.lblMemo1.Name = "lblMemo1"
-        Me.lblMemo1.Size = New System.Drawing.Size(788, 24)
+        Me.lblMemo1.Size = New System.Drawing.Size(788, 28)
         Me.lblMemo1.TabIndex = 96
         Me.lblMemo1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
