@@ -4,7 +4,7 @@ Module Program
     Sub Main()
         Dim frm As New frmSYOHN_SELECT.mFrmSYOHN_SELECT
         frm.ShowDialog()
-        If Not frm.mblnOutFlag Then
+        If Not frm.mblnOutFlag OrElse (frm.mblnMultiSelect AndAlso frm.mintOutSYOHN_Max = 0) Then
             Console.WriteLine("商品は選択されませんでした。")
             Return
         End If
