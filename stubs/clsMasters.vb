@@ -8,6 +8,12 @@ Imports System.Data.OracleClient
 Namespace clsCommDB
 
     Public MustInherit Class mclsMaster
+        Public Structure Data
+            Dim mintKAISYA As Integer
+            Dim mintCD As Integer
+            Dim mstrNM As String
+        End Structure
+
         Public mcnnMate As OracleConnection
         Public mobjcommDB As mclsCommDB
         Public mintKAISYA As Integer
@@ -36,6 +42,14 @@ Namespace clsCommDB
             End Try
         End Function
 
+        ' 会社・コードの名称（無しは False）
+        Protected Function fncName_Get(ByVal strTable As String, ByRef udtData As Data) As Boolean
+            Dim objRow() As Object = fncRow_Get(strTable, "NM", udtData.mintKAISYA, udtData.mintCD)
+            If objRow Is Nothing Then Return False
+            udtData.mstrNM = CStr(objRow(0))
+            Return True
+        End Function
+
         ' 会社のCD・NMを表に追加する（コンボボックス用）
         Protected Sub subIndex_Get(ByVal strTable As String, ByVal dtbTable As DataTable)
             Using rdr As OracleDataReader = fncCommand("SELECT CD, NM FROM " & strTable & " WHERE KAISYA = @P0 ORDER BY CD", mintKAISYA).ExecuteReader()
@@ -51,18 +65,10 @@ End Namespace
 Namespace clsTENPO
     Public Class mclsTENPO
         Inherits clsCommDB.mclsMaster
-        Public Structure Data
-            Dim mintKAISYA As Integer
-            Dim mintCD As Integer
-            Dim mstrNM As String
-        End Structure
         Public mudtTENPO() As Data
 
         Public Function fnc店舗_get() As Boolean
-            Dim objRow() As Object = fncRow_Get("TENPO", "NM", mudtTENPO(0).mintKAISYA, mudtTENPO(0).mintCD)
-            If objRow Is Nothing Then Return False
-            mudtTENPO(0).mstrNM = CStr(objRow(0))
-            Return True
+            Return fncName_Get("TENPO", mudtTENPO(0))
         End Function
 
         Public Sub fncSQL_DataTable_Index_Get(ByVal dtbTable As DataTable)
@@ -101,18 +107,10 @@ End Namespace
 Namespace clsMAKER
     Public Class mclsMAKER
         Inherits clsCommDB.mclsMaster
-        Public Structure Data
-            Dim mintKAISYA As Integer
-            Dim mintCD As Integer
-            Dim mstrNM As String
-        End Structure
         Public mudtMAKER() As Data
 
         Public Function fncメーカ_get() As Boolean
-            Dim objRow() As Object = fncRow_Get("MAKER", "NM", mudtMAKER(0).mintKAISYA, mudtMAKER(0).mintCD)
-            If objRow Is Nothing Then Return False
-            mudtMAKER(0).mstrNM = CStr(objRow(0))
-            Return True
+            Return fncName_Get("MAKER", mudtMAKER(0))
         End Function
 
         Public Sub fncSQL_DataTable_Index_Get(ByVal dtbTable As DataTable)
@@ -124,18 +122,10 @@ End Namespace
 Namespace clsCLASS
     Public Class mclsCLASS
         Inherits clsCommDB.mclsMaster
-        Public Structure Data
-            Dim mintKAISYA As Integer
-            Dim mintCD As Integer
-            Dim mstrNM As String
-        End Structure
         Public mudtCLASS() As Data
 
         Public Function fncクラス_get() As Boolean
-            Dim objRow() As Object = fncRow_Get("CLASS", "NM", mudtCLASS(0).mintKAISYA, mudtCLASS(0).mintCD)
-            If objRow Is Nothing Then Return False
-            mudtCLASS(0).mstrNM = CStr(objRow(0))
-            Return True
+            Return fncName_Get("CLASS", mudtCLASS(0))
         End Function
 
         Public Sub fncSQL_DataTable_Index_Get(ByVal dtbTable As DataTable)
@@ -147,18 +137,10 @@ End Namespace
 Namespace clsSIIRE
     Public Class mclsSIIRE
         Inherits clsCommDB.mclsMaster
-        Public Structure Data
-            Dim mintKAISYA As Integer
-            Dim mintCD As Integer
-            Dim mstrNM As String
-        End Structure
         Public mudtSIIRE() As Data
 
         Public Function fnc仕入先_get() As Boolean
-            Dim objRow() As Object = fncRow_Get("SIIRE", "NM", mudtSIIRE(0).mintKAISYA, mudtSIIRE(0).mintCD)
-            If objRow Is Nothing Then Return False
-            mudtSIIRE(0).mstrNM = CStr(objRow(0))
-            Return True
+            Return fncName_Get("SIIRE", mudtSIIRE(0))
         End Function
 
         Public Sub fncSQL_DataTable_Index_Get(ByVal dtbTable As DataTable)
