@@ -80,7 +80,7 @@ End Namespace
 Namespace clsBUMON
     Public Class mclsBUMON
         Inherits clsCommDB.mclsMaster
-        Public Structure Data
+        Public Shadows Structure Data
             Dim mintKAISYA As Integer
             Dim mintCD As Integer
             Dim mstrNM As String
@@ -152,7 +152,7 @@ End Namespace
 Namespace clsSNAME
     Public Class mclsSNAME
         Inherits clsCommDB.mclsMaster
-        Public Structure Data
+        Public Shadows Structure Data
             Dim mintKAISYA As Integer
             Dim mintMAIN As Integer
             Dim mlngSUB As Long
