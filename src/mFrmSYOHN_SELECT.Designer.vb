@@ -1271,7 +1271,7 @@ Partial Class mFrmSYOHN_SELECT
         Me.lblMemo1.ForeColor = System.Drawing.Color.Blue
         Me.lblMemo1.Location = New System.Drawing.Point(4, 580)
         Me.lblMemo1.Name = "lblMemo1"
-        Me.lblMemo1.Size = New System.Drawing.Size(788, 28)
+        Me.lblMemo1.Size = New System.Drawing.Size(788, 24)
         Me.lblMemo1.TabIndex = 96
         Me.lblMemo1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -1444,7 +1444,7 @@ Partial Class mFrmSYOHN_SELECT
         'mFrmSYOHN_SELECT
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(796, 700)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblMemo1)
