@@ -141,9 +141,11 @@ Partial Public Class mFrmSYOHN_SELECT
                                 ' Focus moves to the next control only after a filtered pick;
                                 ' the unfiltered path moves on through the re-entered call
                                 ' instead.
+                                txt部門F.Focus()
                                 SelectNextControl(ActiveControl, True, True, True, True)
                             Case 22
                                 txt部門T.Text = Format(frmCL.mlngOutCD, "###0")
+                                txt部門T.Focus()
                                 SelectNextControl(ActiveControl, True, True, True, True)
                         End Select
                     End If

@@ -21,6 +21,7 @@ Public Class LookupTests
             Dim listed = Dialog.Press(frm.txt部門F, Keys.End, Function(cds) 11)
             Assert.Equal({10L, 11L, 12L}, listed.Single().OrderBy(Function(cd) cd))
             Assert.Equal("11", frm.txt部門F.Text)
+            Assert.Equal("精肉", frm.lbl部門名F.Text)
         Finally
             frm.Close()
         End Try
@@ -36,6 +37,7 @@ Public Class LookupTests
             Assert.Equal({1L, 2L}, listed(0).OrderBy(Function(cd) cd))
             Assert.Equal({20L, 21L}, listed(1).OrderBy(Function(cd) cd))
             Assert.Equal("21", frm.txt部門T.Text)
+            Assert.Equal("おむつ", frm.lbl部門名T.Text)
         Finally
             frm.Close()
         End Try
