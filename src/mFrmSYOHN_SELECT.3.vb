@@ -671,6 +671,7 @@ Partial Public Class mFrmSYOHN_SELECT
                         lblSiire_NM.Left = gudt項目Data(j).mintPosX + C_Left_ToNm - 424 + 48        '名称表示ラベルx軸
 
                         lblSiire.Top = gudt項目Data(j).mintPosY                                     'ラベルy軸
+                        cbo仕入.Top = gudt項目Data(j).mintPosY
                         txtSiire_CD.Top = gudt項目Data(j).mintPosY                                  'テキストボックスy軸
                         lblSiire_NM.Top = gudt項目Data(j).mintPosY                                  '名称表示ラベルy軸
 
@@ -688,9 +689,9 @@ Partial Public Class mFrmSYOHN_SELECT
                         txtSiire_CD.TabIndex = gudt項目Data(j).mintIndex                            '初期表示フォーカス順確認
                         txtSiire_CD.TabStop = IIf(gudt項目Data(j).mintTabStop = 0, False, True)     'TabStop可否
 
-                        ' This line runs after the text set from mintSiire_CD above. The
-                        ' configured initial value is therefore what the box finally shows.
-                        txtSiire_CD.Text = CStr(gudt項目Data(j).mlngInitFrom)                       '初期値の設定
+                        ' The configured initial value is used only when no supplier was preset
+                        ' through mintSiire_CD, so the code and the name shown above stay a pair.
+                        If mintSiire_CD = 0 Then txtSiire_CD.Text = CStr(gudt項目Data(j).mlngInitFrom) '初期値の設定
 
                         txtSiire_CD.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
                         txtSiire_CD.MaxLength = gudt項目Data(j).mintNnsMaxByte

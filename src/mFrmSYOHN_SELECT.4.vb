@@ -19,6 +19,7 @@ Partial Public Class mFrmSYOHN_SELECT
             .DisplayMember = "NM"
         End With
         With cbo部門T
+            .BindingContext = New BindingContext        'Fromと別の位置を持たせる
             .DataSource = gdtbBumon
             .DisplayMember = "NM"
         End With

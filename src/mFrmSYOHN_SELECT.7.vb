@@ -219,7 +219,7 @@ Partial Public Class mFrmSYOHN_SELECT
         End If
 
         ' Only the first four characters are used, so "12345" looks up code 1234.
-        intCD = CInt(Mid(txt部門F.Text, 1, 4))
+        intCD = Val(Mid(txt部門F.Text, 1, 4))
 
         '部門マスタの構造体初期化
         ReDim gobjBUMON.mudtBUMON(0)
@@ -271,7 +271,7 @@ Partial Public Class mFrmSYOHN_SELECT
             Exit Sub
         End If
 
-        intCD = CInt(Mid(txt部門T.Text, 1, 4))
+        intCD = Val(Mid(txt部門T.Text, 1, 4))
 
         '部門マスタの構造体初期化
         ReDim gobjBUMON.mudtBUMON(0)
@@ -314,7 +314,7 @@ Partial Public Class mFrmSYOHN_SELECT
 
         ' Only the first nine characters are used, because the maker code is longer than the 部門
         ' and クラス codes.
-        intCD = CInt(Mid(txtメーカーF.Text, 1, 9))
+        intCD = Val(Mid(txtメーカーF.Text, 1, 9))
 
         'メーカーマスタの構造体初期化
         ReDim gobjMAKER.mudtMAKER(0)
@@ -363,7 +363,7 @@ Partial Public Class mFrmSYOHN_SELECT
             Exit Sub
         End If
 
-        intCD = CInt(Mid(txtメーカーT.Text, 1, 9))
+        intCD = Val(Mid(txtメーカーT.Text, 1, 9))
 
         'メーカーマスタの構造体初期化
         ReDim gobjMAKER.mudtMAKER(0)
@@ -404,7 +404,7 @@ Partial Public Class mFrmSYOHN_SELECT
             Exit Sub
         End If
 
-        intCD = CInt(Mid(txtクラスF.Text, 1, 4))
+        intCD = Val(Mid(txtクラスF.Text, 1, 4))
 
         ReDim gobjCLASS.mudtCLASS(0)
 
@@ -451,7 +451,7 @@ Partial Public Class mFrmSYOHN_SELECT
             Exit Sub
         End If
 
-        intCD = CInt(Mid(txtクラスT.Text, 1, 4))
+        intCD = Val(Mid(txtクラスT.Text, 1, 4))
 
         ReDim gobjCLASS.mudtCLASS(0)
 

@@ -31,13 +31,14 @@ Partial Public Class mFrmSYOHN_SELECT
         If txt棚番号T.Text = Nothing Then txt棚番号T.Text = "99999999"
         'メインＳＱＬ作成
         mstrSQL_Where = " WHERE  A.KAISYA = " & mintInKaisya
-        ' CInt throws on non-numeric text, and no handler exists in this method.
-        Dim intBumonFrom As Integer = CInt(txt部門F.Text)
-        Dim intBumonToo As Integer = CInt(txt部門T.Text)
-        Dim intMakerFrom As Integer = CInt(txtメーカーF.Text)
-        Dim intMakerToo As Integer = CInt(txtメーカーT.Text)
-        Dim intClassFrom As Integer = CInt(txtクラスF.Text)
-        Dim intClassToo As Integer = CInt(txtクラスT.Text)
+        ' 部門, メーカー and クラス are read with Val, as their boxes' LostFocus reads them. For the
+        ' other boxes CInt throws on non-numeric text, and no handler exists in this method.
+        Dim intBumonFrom As Integer = CInt(Val(txt部門F.Text))
+        Dim intBumonToo As Integer = CInt(Val(txt部門T.Text))
+        Dim intMakerFrom As Integer = CInt(Val(txtメーカーF.Text))
+        Dim intMakerToo As Integer = CInt(Val(txtメーカーT.Text))
+        Dim intClassFrom As Integer = CInt(Val(txtクラスF.Text))
+        Dim intClassToo As Integer = CInt(Val(txtクラスT.Text))
         ' Slashes are removed so that SETDATE is compared as an 8-digit integer. The defaults
         ' become 0 and 99999999.
         Dim intDateFrom As Integer = CInt(Replace(txt登録日付F.Text, "/", ""))
@@ -181,8 +182,8 @@ Partial Public Class mFrmSYOHN_SELECT
             End If
         End If
         With CntFP
-            ' Both zero and the failure value -1 clear the status message.
-            If intCount > 0 Then
+            ' Zero, the failure value -1 and a declined fetch clear the status message.
+            If intCount > 0 AndAlso strError = "" Then
                 .mcntFPstrMsg = " " & intCount.ToString & "件のデータを抽出しました"
             Else
                 .mcntFPstrMsg = ""
@@ -435,11 +436,11 @@ Partial Public Class mFrmSYOHN_SELECT
                     mudtOutSYOHN(intRowCount).decDKIN = CDec(dgvBody.Rows(i).Cells("DKIN").Value)
                     mudtOutSYOHN(intRowCount).decUKIN = CDec(dgvBody.Rows(i).Cells("UKIN").Value)
                     mudtOutSYOHN(intRowCount).intMIX = CInt(dgvBody.Rows(i).Cells("MIX").Value)
-                    mudtOutSYOHN(intRowCount).decTEIKA = CInt(dgvBody.Rows(i).Cells("TEIKA").Value)
-                    mudtOutSYOHN(intRowCount).decDKINS = CInt(dgvBody.Rows(i).Cells("DKINS").Value)
-                    mudtOutSYOHN(intRowCount).decUKINS = CInt(dgvBody.Rows(i).Cells("UKINS").Value)
-                    mudtOutSYOHN(intRowCount).decDKINZ = CInt(dgvBody.Rows(i).Cells("DKINZ").Value)
-                    mudtOutSYOHN(intRowCount).decUKINZ = CInt(dgvBody.Rows(i).Cells("UKINZ").Value)
+                    mudtOutSYOHN(intRowCount).decTEIKA = CDec(dgvBody.Rows(i).Cells("TEIKA").Value)
+                    mudtOutSYOHN(intRowCount).decDKINS = CDec(dgvBody.Rows(i).Cells("DKINS").Value)
+                    mudtOutSYOHN(intRowCount).decUKINS = CDec(dgvBody.Rows(i).Cells("UKINS").Value)
+                    mudtOutSYOHN(intRowCount).decDKINZ = CDec(dgvBody.Rows(i).Cells("DKINZ").Value)
+                    mudtOutSYOHN(intRowCount).decUKINZ = CDec(dgvBody.Rows(i).Cells("UKINZ").Value)
                     ' The store is read from the box at collection time, not from the search that
                     ' produced the rows.
                     mudtOutSYOHN(intRowCount).intTENPO = CInt(txt店舗.Text.Trim)
@@ -464,7 +465,7 @@ Partial Public Class mFrmSYOHN_SELECT
             mudtOutSYOHN(intRowCount).decDKIN = CDec(dgvBody.SelectedRows.Item(0).Cells("DKIN").Value)
             mudtOutSYOHN(intRowCount).decUKIN = CDec(dgvBody.SelectedRows.Item(0).Cells("UKIN").Value)
             mudtOutSYOHN(intRowCount).intMIX = CInt(dgvBody.SelectedRows.Item(0).Cells("MIX").Value)
-            mudtOutSYOHN(intRowCount).decTEIKA = CInt(dgvBody.SelectedRows.Item(0).Cells("TEIKA").Value)
+            mudtOutSYOHN(intRowCount).decTEIKA = CDec(dgvBody.SelectedRows.Item(0).Cells("TEIKA").Value)
             mudtOutSYOHN(intRowCount).intTENPO = CInt(txt店舗.Text.Trim)
             mudtOutSYOHN(intRowCount).strTenpo = lbl店舗名.Text
         End If
@@ -519,6 +520,9 @@ Partial Public Class mFrmSYOHN_SELECT
             gobjCommDB.psbログ出力ERR(mstrPGMID, strSQL, Nothing)
             ' -1 marks a failure, distinct from 0 matches.
             intRet = -1
+        Finally
+            If objOraRd IsNot Nothing Then objOraRd.Close()
+            objOraComm.Dispose()
         End Try
         Return intRet
     End Function

@@ -307,6 +307,7 @@ Partial Public Class mFrmSYOHN_SELECT
         End With
 
         With cboクラスT
+            .BindingContext = New BindingContext        'Fromと別の位置を持たせる
             .DataSource = gdtbClass
             .DisplayMember = "NM"
         End With
@@ -535,6 +536,7 @@ Partial Public Class mFrmSYOHN_SELECT
         End With
 
         With cboメーカーT
+            .BindingContext = New BindingContext        'Fromと別の位置を持たせる
             .DataSource = gdtbMaker
             .DisplayMember = "NM"
         End With
@@ -661,7 +663,7 @@ Partial Public Class mFrmSYOHN_SELECT
             intSaveSiireLeft = .Left
             intSaveSiireWidth = .Width
             ' ドロップダウンの都合上、表示位置とサイズを調整する
-            .SetBounds(txtSiire_CD.Left, .Top, intSaveSiireLeft - lblSiire.Left + .Width, .Height)
+            .SetBounds(lblSiire.Left, .Top, intSaveSiireLeft - lblSiire.Left + .Width, .Height)
 
             ' ビジュアル上の修正
             .MaxDropDownItems = C_レポート

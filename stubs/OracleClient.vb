@@ -39,6 +39,7 @@ Namespace System.Data.OracleClient
     End Class
 
     Public Class OracleCommand
+        Implements IDisposable
         Private ReadOnly mcmd As New MySqlCommand()
         Public Property CommandText As String
         Public Property Connection As OracleConnection
@@ -56,6 +57,10 @@ Namespace System.Data.OracleClient
             Connection.mrdrOpen = mcmd.ExecuteReader()
             Return New OracleDataReader(Connection.mrdrOpen)
         End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            mcmd.Dispose()
+        End Sub
 
         ' Oracle reads a number glued to a following word (99999999ORDER) as two tokens,
         ' MariaDB does not: split them, outside quoted literals only.

@@ -14,7 +14,11 @@ Public Class CodeBoxTests
                 (frm.txtメーカーT, "200", frm.lblメーカー名T, "さくら製菓"),
                 (frm.txtクラスF, "1", frm.lblクラス名F, "生鮮"),
                 (frm.txtクラスT, "3", frm.lblクラス名T, "雑貨"),
-                (frm.txtSiire_CD, "500", CType(frm.Controls.Find("lblSiire_NM", True)(0), Label), "東京青果")}
+                (frm.txtSiire_CD, "500", CType(frm.Controls.Find("lblSiire_NM", True)(0), Label), "東京青果"),
+                (frm.txt部門F, "11A", frm.lbl部門名F, "精肉"),
+                (frm.txt部門F, "  ", frm.lbl部門名F, ""),
+                (frm.txtメーカーF, "200A", frm.lblメーカー名F, "さくら製菓"),
+                (frm.txtクラスF, "2A", frm.lblクラス名F, "加工品")}
             For Each c In cases
                 Dialog.Enter(frm, c.box, c.text)
                 Assert.Equal(c.expected, c.name.Text)
@@ -58,6 +62,8 @@ Public Class CodeBoxTests
                 Assert.Equal(CStr(row("NM")), c.name.Text)
                 Assert.Equal(intWidth, c.picker.Width)
             Next
+            Dialog.Choose(frm.cboクラスT, 0)
+            Assert.Equal(CStr(CType(frm.cboクラスT.Items(0), DataRowView)("CD")), frm.txtクラスT.Text)
             Dialog.Choose(CType(frm.Controls.Find("cbo仕入", True)(0), ComboBox), 1)
             Assert.Equal("600", frm.txtSiire_CD.Text)
             Assert.Equal("関東日用品", frm.Controls.Find("lblSiire_NM", True)(0).Text)

@@ -2,6 +2,7 @@ Public Class SearchTests
     ' Codes are the last three digits of the products found (stubs/sample.sql).
     <Theory>
     <InlineData("部門 20-21", "19,26,33")>
+    <InlineData("部門 20A-21", "19,26,33")>
     <InlineData("前方一致 りんご", "11")>
     <InlineData("部分一致 りんご", "11,28")>
     <InlineData("商品番号", "26")>
@@ -16,6 +17,7 @@ Public Class SearchTests
         Try
             Select Case strCase
                 Case "部門 20-21" : frm.txt部門F.Text = "20" : frm.txt部門T.Text = "21"
+                Case "部門 20A-21" : frm.txt部門F.Text = "20A" : frm.txt部門T.Text = "21"
                 Case "前方一致 りんご" : frm.txt商品名.Text = "りんご"
                 Case "部分一致 りんご" : frm.txt商品名.Text = "りんご" : frm.rbn部分一致.Checked = True
                 Case "商品番号" : frm.txt商品番号.Text = "0026"
@@ -59,10 +61,14 @@ Public Class SearchTests
     Public Sub F11_NoMatch_SaysSo_AndLeavesF12Off()
         Dim frm = Dialog.Open()
         Try
+            frm.txt商品名.Focus()
             frm.txt商品名.Text = "該当なし"
             Assert.Equal("確認", Dialog.Key(frm, 11))
             Assert.False(frm.CntFP.mcntFPintF_FUNC(12))
             Assert.Equal("", frm.CntFP.mcntFPstrMsg)
+            ' The count's reader is closed, not left open on the connection.
+            Dim rdr As Object = GetType(System.Data.OracleClient.OracleConnection).GetField("mrdrOpen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(gobjCommDB.mcnnMate)
+            Assert.True(rdr.IsClosed)
         Finally
             frm.Close()
         End Try
