@@ -145,7 +145,7 @@ Partial Class mFrmSYOHN_SELECT
         dataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         dataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.dgvBody.DefaultCellStyle = dataGridViewCellStyle2
-        Me.dgvBody.Location = New System.Drawing.Point(4, C_Left_FrNm)
+        Me.dgvBody.Location = New System.Drawing.Point(4, 232)
         Me.dgvBody.Name = "dgvBody"
         dataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         dataGridViewCellStyle3.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer))
@@ -174,9 +174,9 @@ Partial Class mFrmSYOHN_SELECT
         Me.lbl部門.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl部門.Enabled = False
         Me.lbl部門.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl部門.Location = New System.Drawing.Point(F選択, 26)
+        Me.lbl部門.Location = New System.Drawing.Point(12, 26)
         Me.lbl部門.Name = "lbl部門"
-        Me.lbl部門.Size = New System.Drawing.Size(C_Left_FrTx, 20)
+        Me.lbl部門.Size = New System.Drawing.Size(120, 20)
         Me.lbl部門.TabIndex = 0
         Me.lbl部門.Text = "部門ｺｰﾄﾞ*:"
         Me.lbl部門.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -231,7 +231,7 @@ Partial Class mFrmSYOHN_SELECT
         Me.lbl部門名F.Location = New System.Drawing.Point(244, 26)
         Me.lbl部門名F.Name = "lbl部門名F"
         Me.lbl部門名F.Size = New System.Drawing.Size(172, 20)
-        Me.lbl部門名F.TabIndex = C_レポート
+        Me.lbl部門名F.TabIndex = 10
         Me.lbl部門名F.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.lbl部門名F.Visible = False
         '
@@ -280,9 +280,9 @@ Partial Class mFrmSYOHN_SELECT
         Me.lblメーカー.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblメーカー.Enabled = False
         Me.lblメーカー.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblメーカー.Location = New System.Drawing.Point(F選択, 48)
+        Me.lblメーカー.Location = New System.Drawing.Point(12, 48)
         Me.lblメーカー.Name = "lblメーカー"
-        Me.lblメーカー.Size = New System.Drawing.Size(C_Left_FrTx, 20)
+        Me.lblメーカー.Size = New System.Drawing.Size(120, 20)
         Me.lblメーカー.TabIndex = 14
         Me.lblメーカー.Text = "メーカーｺｰﾄﾞ*:"
         Me.lblメーカー.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -386,9 +386,9 @@ Partial Class mFrmSYOHN_SELECT
         Me.lblクラス.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblクラス.Enabled = False
         Me.lblクラス.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblクラス.Location = New System.Drawing.Point(F選択, 70)
+        Me.lblクラス.Location = New System.Drawing.Point(12, 70)
         Me.lblクラス.Name = "lblクラス"
-        Me.lblクラス.Size = New System.Drawing.Size(C_Left_FrTx, 20)
+        Me.lblクラス.Size = New System.Drawing.Size(120, 20)
         Me.lblクラス.TabIndex = 20
         Me.lblクラス.Text = "クラスｺｰﾄﾞ *:"
         Me.lblクラス.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -466,9 +466,9 @@ Partial Class mFrmSYOHN_SELECT
         Me.lbl登録日付.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl登録日付.Enabled = False
         Me.lbl登録日付.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl登録日付.Location = New System.Drawing.Point(F選択, 92)
+        Me.lbl登録日付.Location = New System.Drawing.Point(12, 92)
         Me.lbl登録日付.Name = "lbl登録日付"
-        Me.lbl登録日付.Size = New System.Drawing.Size(C_Left_FrTx, 20)
+        Me.lbl登録日付.Size = New System.Drawing.Size(120, 20)
         Me.lbl登録日付.TabIndex = 25
         Me.lbl登録日付.Text = "登録日付 :"
         Me.lbl登録日付.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -544,9 +544,9 @@ Partial Class mFrmSYOHN_SELECT
         Me.lbl棚番号.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl棚番号.Enabled = False
         Me.lbl棚番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl棚番号.Location = New System.Drawing.Point(F選択, 114)
+        Me.lbl棚番号.Location = New System.Drawing.Point(12, 114)
         Me.lbl棚番号.Name = "lbl棚番号"
-        Me.lbl棚番号.Size = New System.Drawing.Size(C_Left_FrTx, 20)
+        Me.lbl棚番号.Size = New System.Drawing.Size(120, 20)
         Me.lbl棚番号.TabIndex = 29
         Me.lbl棚番号.Text = "棚番号 :"
         Me.lbl棚番号.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -588,7 +588,7 @@ Partial Class mFrmSYOHN_SELECT
         Me.txt棚番号F.NnsSelAll = True
         Me.txt棚番号F.Nnsﾏｲﾅｽ = False
         Me.txt棚番号F.Size = New System.Drawing.Size(92, 20)
-        Me.txt棚番号F.TabIndex = C_レポート
+        Me.txt棚番号F.TabIndex = 10
         Me.txt棚番号F.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.txt棚番号F.Visible = False
         '
@@ -650,9 +650,9 @@ Partial Class mFrmSYOHN_SELECT
         Me.lbl店舗.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl店舗.Enabled = False
         Me.lbl店舗.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl店舗.Location = New System.Drawing.Point(F選択, 4)
+        Me.lbl店舗.Location = New System.Drawing.Point(12, 4)
         Me.lbl店舗.Name = "lbl店舗"
-        Me.lbl店舗.Size = New System.Drawing.Size(C_Left_FrTx, 20)
+        Me.lbl店舗.Size = New System.Drawing.Size(120, 20)
         Me.lbl店舗.TabIndex = 35
         Me.lbl店舗.Text = "店舗ｺｰﾄﾞ*:"
         Me.lbl店舗.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -787,9 +787,9 @@ Partial Class mFrmSYOHN_SELECT
         Me.lbl商品名.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl商品名.Enabled = False
         Me.lbl商品名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl商品名.Location = New System.Drawing.Point(F選択, 158)
+        Me.lbl商品名.Location = New System.Drawing.Point(12, 158)
         Me.lbl商品名.Name = "lbl商品名"
-        Me.lbl商品名.Size = New System.Drawing.Size(C_Left_FrTx, 20)
+        Me.lbl商品名.Size = New System.Drawing.Size(120, 20)
         Me.lbl商品名.TabIndex = 447
         Me.lbl商品名.Text = "商品名 :"
         Me.lbl商品名.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -852,7 +852,7 @@ Partial Class mFrmSYOHN_SELECT
         Me.rbn前方一致.AutoSize = True
         Me.rbn前方一致.Checked = True
         Me.rbn前方一致.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.rbn前方一致.Location = New System.Drawing.Point(F選択, 16)
+        Me.rbn前方一致.Location = New System.Drawing.Point(12, 16)
         Me.rbn前方一致.Name = "rbn前方一致"
         Me.rbn前方一致.Size = New System.Drawing.Size(81, 17)
         Me.rbn前方一致.TabIndex = 201
@@ -1142,9 +1142,9 @@ Partial Class mFrmSYOHN_SELECT
         Me.lblレポート.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblレポート.Enabled = False
         Me.lblレポート.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblレポート.Location = New System.Drawing.Point(C_Left_ToTx, 116)
+        Me.lblレポート.Location = New System.Drawing.Point(428, 116)
         Me.lblレポート.Name = "lblレポート"
-        Me.lblレポート.Size = New System.Drawing.Size(C_Left_FrTx, 20)
+        Me.lblレポート.Size = New System.Drawing.Size(120, 20)
         Me.lblレポート.TabIndex = 99
         Me.lblレポート.Text = "レポート :"
         Me.lblレポート.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1180,7 +1180,7 @@ Partial Class mFrmSYOHN_SELECT
         Me.rbn定価.AutoSize = True
         Me.rbn定価.Checked = True
         Me.rbn定価.Font = New System.Drawing.Font("MS UI Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.rbn定価.Location = New System.Drawing.Point(F選択, 3)
+        Me.rbn定価.Location = New System.Drawing.Point(12, 3)
         Me.rbn定価.Name = "rbn定価"
         Me.rbn定価.Size = New System.Drawing.Size(48, 15)
         Me.rbn定価.TabIndex = 1
@@ -1232,7 +1232,7 @@ Partial Class mFrmSYOHN_SELECT
         Me.txt商品番号.NnsSelAll = True
         Me.txt商品番号.Nnsﾏｲﾅｽ = False
         Me.txt商品番号.Size = New System.Drawing.Size(112, 20)
-        Me.txt商品番号.TabIndex = F選択
+        Me.txt商品番号.TabIndex = 12
         Me.txt商品番号.Tag = "8"
         Me.txt商品番号.Text = "1234567890123"
         Me.txt商品番号.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -1256,9 +1256,9 @@ Partial Class mFrmSYOHN_SELECT
         Me.lbl商品番号.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl商品番号.Enabled = False
         Me.lbl商品番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl商品番号.Location = New System.Drawing.Point(F選択, 136)
+        Me.lbl商品番号.Location = New System.Drawing.Point(12, 136)
         Me.lbl商品番号.Name = "lbl商品番号"
-        Me.lbl商品番号.Size = New System.Drawing.Size(C_Left_FrTx, 20)
+        Me.lbl商品番号.Size = New System.Drawing.Size(120, 20)
         Me.lbl商品番号.TabIndex = 467
         Me.lbl商品番号.Text = "商品番号 :"
         Me.lbl商品番号.TextAlign = System.Drawing.ContentAlignment.MiddleRight
