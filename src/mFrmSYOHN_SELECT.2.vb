@@ -130,7 +130,7 @@ Partial Public Class mFrmSYOHN_SELECT
             ' Example: txt店舗.Left 100, combo Left 180 and Width 120 give Left 100 and Width 200,
             ' right edge still 300.
             .SetBounds(txt店舗.Left, .Top, intSaveTenpoLeft - txt店舗.Left + .Width, .Height)   'Drop Down時の大きさにする
-            .MaxDropDownItems = C_レポート
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -285,8 +285,6 @@ Partial Public Class mFrmSYOHN_SELECT
         If mXml画面定義.Xmlレポート = vbNullString Then
         Else
             strData = Split(mXml画面定義.Xmlレポート, ",")           'ファンクション
-            ' C_レポート (10) is both this item slot and the drop-down row count of cbo店舗, so changing
-            ' it moves both.
             sub各項目定義変換処理(strData, C_レポート)          '各項目定義変換処理
         End If
         '↑

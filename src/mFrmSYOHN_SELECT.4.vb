@@ -35,7 +35,7 @@ Partial Public Class mFrmSYOHN_SELECT
             ' its right edge. For example, a code box at Left 100 and a combo at Left 180 with
             ' Width 20 give Left 100 and Width 100, so the right edge stays at 200.
             .SetBounds(txt部門F.Left, .Top, intSaveBumonLeft - txt部門F.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_レポート
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -70,7 +70,7 @@ Partial Public Class mFrmSYOHN_SELECT
             intSaveBumonLeft = .Left
             intSaveBumonWidth = .Width
             .SetBounds(txt部門T.Left, .Top, intSaveBumonLeft - txt部門T.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_レポート
+            .MaxDropDownItems = 10
         End With
     End Sub
 

@@ -369,9 +369,8 @@ Partial Public Class mFrmSYOHN_SELECT
             txt店舗.Text = CStr(0)
         End If
 
-        ' Slots 1 to F選択 are all given handlers by the loop below, so each slot in that range must
-        ' hold a textbox first; an empty slot makes AddHandler throw. Two slots are indexed by
-        ' C_レポート and F選択, so those constants must fill the gaps in the range.
+        ' Slots 1 to 12 are all given handlers by the loop below, so each slot in that range must
+        ' hold a textbox first; an empty slot makes AddHandler throw.
         cntTextBox(1) = txt店舗               '店舗
         cntTextBox(2) = txt部門F               '部門F
         cntTextBox(3) = txt部門T               '部門T
@@ -383,13 +382,13 @@ Partial Public Class mFrmSYOHN_SELECT
         cntTextBox(8) = txt登録日付F
         cntTextBox(9) = txt登録日付T
 
-        cntTextBox(C_レポート) = txt棚番号F
+        cntTextBox(10) = txt棚番号F
         cntTextBox(11) = txt棚番号T
 
-        cntTextBox(F選択) = txt商品名
+        cntTextBox(12) = txt商品名
 
         Dim i As Integer
-        For i = 1 To F選択
+        For i = 1 To 12
             '   全てのテキストボックスのLeaveイベント
             AddHandler cntTextBox(i).Leave, AddressOf subTextBox_Leave
             '   全てのテキストボックスのGotFocusイベント
@@ -600,7 +599,7 @@ Partial Public Class mFrmSYOHN_SELECT
             txt部門T.Text = mstrBumon
             lbl部門名T.Text = mstrBumonNm
         ElseIf e.KeyCode = Keys.End Then    '最終
-            Call SubEnd_Key_Down(C_Top_Note)
+            Call SubEnd_Key_Down(22)
         End If
     End Sub
 

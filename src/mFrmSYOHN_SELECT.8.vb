@@ -131,7 +131,7 @@ Partial Public Class mFrmSYOHN_SELECT
             .mcntFPstrMsg = " 対象データを抽出中・・・"
             .cntsubFP_Disp(5)
             .mcntFPintPbar(0) = 100
-            .mcntFPintPbar(1) = C_レポート
+            .mcntFPintPbar(1) = 10
             .cntsubFP_Disp(6)
             .Refresh()
         End With

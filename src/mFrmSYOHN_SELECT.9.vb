@@ -172,9 +172,7 @@ Partial Public Class mFrmSYOHN_SELECT
                                 Call SubEnd_Key_Down(21)
                             Case 22
                                 txt部門T.Text = Format(frmCL.mlngOutCD, "###0")
-                                ' C_Top_Note equals 22, so this call re-enters with the tag of
-                                ' the upper 部門 field.
-                                Call SubEnd_Key_Down(C_Top_Note)
+                                Call SubEnd_Key_Down(22)
                         End Select
                     End If
                 End If

@@ -328,7 +328,7 @@ Partial Public Class mFrmSYOHN_SELECT
             .SetBounds(txtクラスF.Left, .Top, intSaveClassLeft - txtクラスF.Left + .Size.Width, .Height)
 
             ' ビジュアル上の修正
-            .MaxDropDownItems = C_レポート
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -387,7 +387,7 @@ Partial Public Class mFrmSYOHN_SELECT
             .SetBounds(txtクラスT.Left, .Top, intSaveClassLeft - txtクラスT.Left + .Size.Width, .Height)
 
             ' ビジュアル上の修正
-            .MaxDropDownItems = C_レポート
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -556,7 +556,7 @@ Partial Public Class mFrmSYOHN_SELECT
             .SetBounds(txtメーカーF.Left, .Top, intSaveMakerLeft - txtメーカーF.Left + .Size.Width, .Height)
 
             ' ビジュアル上の修正
-            .MaxDropDownItems = C_レポート
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -609,7 +609,7 @@ Partial Public Class mFrmSYOHN_SELECT
             .SetBounds(txtメーカーT.Left, .Top, intSaveMakerLeft - txtメーカーT.Left + .Width, .Height)
 
             ' ビジュアル上の修正
-            .MaxDropDownItems = C_レポート
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -666,7 +666,7 @@ Partial Public Class mFrmSYOHN_SELECT
             .SetBounds(lblSiire.Left, .Top, intSaveSiireLeft - lblSiire.Left + .Width, .Height)
 
             ' ビジュアル上の修正
-            .MaxDropDownItems = C_レポート
+            .MaxDropDownItems = 10
         End With
 
     End Sub
