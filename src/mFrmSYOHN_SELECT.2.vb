@@ -240,46 +240,46 @@ Partial Public Class mFrmSYOHN_SELECT
         ' Split of an empty entry yields one element, which the converters treat as not defined
         ' (flag 0).
         strData = Split(mXml画面定義.Xmlタイトル, ",")           '印字条件名称
-        sub各項目定義変換処理(strData, 0)          '各項目定義変換処理
+        sub各項目定義変換処理(strData, C_タイトル)          '各項目定義変換処理
 
         strData = Split(mXml画面定義.Xml店舗, ",")               '店舗
-        sub各項目定義変換処理(strData, 1)             '各項目定義変換処理
+        sub各項目定義変換処理(strData, C_店舗)             '各項目定義変換処理
 
         strData = Split(mXml画面定義.Xml部門, ",")               '部門
-        sub各項目定義変換処理(strData, 2)             '各項目定義変換処理
+        sub各項目定義変換処理(strData, C_部門)             '各項目定義変換処理
 
         strData = Split(mXml画面定義.Xmlメーカー, ",")           'メーカー
-        sub各項目定義変換処理(strData, 3)             '各項目定義変換処理
+        sub各項目定義変換処理(strData, C_メーカー)             '各項目定義変換処理
 
         strData = Split(mXml画面定義.Xmlクラス, ",")             'クラス
-        sub各項目定義変換処理(strData, 4)             '各項目定義変換処理
+        sub各項目定義変換処理(strData, C_クラス)             '各項目定義変換処理
 
         strData = Split(mXml画面定義.Xml登録日付, ",")           '登録日付
-        sub各項目定義変換処理(strData, 5)       '各項目定義変換処理
+        sub各項目定義変換処理(strData, C_登録日付)       '各項目定義変換処理
 
         strData = Split(mXml画面定義.Xml棚番号, ",")             '棚番号
-        sub各項目定義変換処理(strData, 6)           '各項目定義変換処理
+        sub各項目定義変換処理(strData, C_棚番号)           '各項目定義変換処理
 
         strData = Split(mXml画面定義.Xml商品名, ",")             '商品名
-        sub各項目定義変換処理(strData, 7)          '各項目定義変換処理
+        sub各項目定義変換処理(strData, C_商品名)          '各項目定義変換処理
 
         ' An empty or Nothing entry skips conversion, so slot 8 keeps whatever it already held
         ' instead of being switched off with flag 0.
         If mXml画面定義.Xml商品番号 = vbNullString Then
         Else
             strData = Split(mXml画面定義.Xml商品番号, ",")           '商品番号
-            sub各項目定義変換処理(strData, 8)          '各項目定義変換処理
+            sub各項目定義変換処理(strData, C_商品番号)          '各項目定義変換処理
         End If
 
         If mXml画面定義.Xml価格 = vbNullString Then
         Else
             strData = Split(mXml画面定義.Xml価格, ",")             '価格
-            sub各項目定義変換処理(strData, 9)            '各項目定義変換処理
+            sub各項目定義変換処理(strData, C_価格)            '各項目定義変換処理
         End If
 
         strData = Split(mXml画面定義.Xml検索方法, ",")
         ' Radio definitions are stored at index 1, not 0.
-        subラジオボタン定義変換処理(strData, 1)             '検索方法
+        subラジオボタン定義変換処理(strData, C_検索方法)             '検索方法
 
         '↓追加（Ver.2 2009/09/15)
         If mXml画面定義.Xmlレポート = vbNullString Then
@@ -295,7 +295,7 @@ Partial Public Class mFrmSYOHN_SELECT
             mintSiire_Type = 0
         Else
             strData = Split(mXml画面定義.Xml仕入先, ",")             'ファンクション
-            sub各項目定義変換処理(strData, 11)          '各項目定義変換処理
+            sub各項目定義変換処理(strData, C_仕入先)          '各項目定義変換処理
         End If
     End Sub
 

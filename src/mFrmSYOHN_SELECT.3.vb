@@ -26,7 +26,7 @@ Partial Public Class mFrmSYOHN_SELECT
     '************************************************************************
     Private Sub sub画面項目セット処理()
         'セットアップ情報を取得するのは1度で良い
-        gHeaderTitle = RTrim(gudt項目Data(0).mstrMemo1)            'ヘッダータイトルの取得
+        gHeaderTitle = RTrim(gudt項目Data(C_タイトル).mstrMemo1)            'ヘッダータイトルの取得
 
         ' These two values track the vertical extent of all shown rows. Each shown row can only
         ' lower intStartLine to its Top and raise intEndLine to its bottom. So the start begins at
@@ -44,7 +44,7 @@ Partial Public Class mFrmSYOHN_SELECT
             ' Entry 0 of gudt項目Data holds the header title read above, so rows start at index 1.
             j = i
             Select Case i
-                Case 1                  '店舗
+                Case C_店舗               '店舗
                     ' A row is laid out only when mintFlag is 1. Any other value skips it
                     ' entirely, so its controls keep whatever Visible, Enabled and position they
                     ' had before.
@@ -109,7 +109,7 @@ Partial Public Class mFrmSYOHN_SELECT
 
                         ' Tag carries the row number of its Case. Both boxes of a range share the
                         ' same number, so either box identifies its row.
-                        txt店舗.Tag = 1
+                        txt店舗.Tag = C_店舗
                         ' The controls of a row share one Top, so checking the store text box
                         ' alone is enough to update the header extent.
                         If intStartLine > txt店舗.Top Then intStartLine = txt店舗.Top
@@ -119,7 +119,7 @@ Partial Public Class mFrmSYOHN_SELECT
 
                     End If
 
-                Case 2                  '部門From-To
+                Case C_部門               '部門From-To
                     If gudt項目Data(j).mintFlag = 1 Then
                         lbl部門.Left = gudt項目Data(j).mintPosX                                     '部門ラベルX軸
                         txt部門F.Left = gudt項目Data(j).mintPosX + C_Left_FrTx                      '部門テキストF X軸
@@ -195,15 +195,15 @@ Partial Public Class mFrmSYOHN_SELECT
                         cbo部門F.MaxLength = gudt項目Data(j).mintNnsMaxByte
                         cbo部門T.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
-                        txt部門F.Tag = 2
-                        txt部門T.Tag = 2
+                        txt部門F.Tag = C_部門
+                        txt部門T.Tag = C_部門
                         If intStartLine > txt部門F.Top Then intStartLine = txt部門F.Top
                         If intEndLine < (txt部門F.Top + txt部門F.Height) Then intEndLine = (txt部門F.Top + txt部門F.Height)
                     Else
 
                     End If
 
-                Case 3                  'メーカーFrom-To
+                Case C_メーカー             'メーカーFrom-To
                     If gudt項目Data(j).mintFlag = 1 Then
                         lblメーカー.Left = gudt項目Data(j).mintPosX                                 'メーカーラベルX軸
                         txtメーカーF.Left = gudt項目Data(j).mintPosX + C_Left_FrTx                  'メーカーテキストF X軸
@@ -270,15 +270,15 @@ Partial Public Class mFrmSYOHN_SELECT
                         cboメーカーF.MaxLength = gudt項目Data(j).mintNnsMaxByte
                         cboメーカーT.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
-                        txtメーカーF.Tag = 3
-                        txtメーカーT.Tag = 3
+                        txtメーカーF.Tag = C_メーカー
+                        txtメーカーT.Tag = C_メーカー
                         If intStartLine > txtメーカーF.Top Then intStartLine = txtメーカーF.Top
                         If intEndLine < (txtメーカーF.Top + txtメーカーF.Height) Then intEndLine = (txtメーカーF.Top + txtメーカーF.Height)
                     Else
 
                     End If
 
-                Case 4                  'クラスFrom-To
+                Case C_クラス              'クラスFrom-To
                     If gudt項目Data(j).mintFlag = 1 Then
 
                         lblクラス.Left = gudt項目Data(j).mintPosX                                   'クラスラベルX軸
@@ -344,15 +344,15 @@ Partial Public Class mFrmSYOHN_SELECT
                         cboクラスT.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
 
-                        txtクラスF.Tag = 4
-                        txtクラスT.Tag = 4
+                        txtクラスF.Tag = C_クラス
+                        txtクラスT.Tag = C_クラス
                         If intStartLine > txtクラスF.Top Then intStartLine = txtクラスF.Top
                         If intEndLine < (txtクラスF.Top + txtクラスF.Height) Then intEndLine = (txtクラスF.Top + txtクラスF.Height)
                     Else
 
                     End If
 
-                Case 5                  '登録日付From-To
+                Case C_登録日付             '登録日付From-To
                     If gudt項目Data(j).mintFlag = 1 Then
 
                         lbl登録日付.Left = gudt項目Data(j).mintPosX                                 '登録日付ラベルX軸
@@ -403,15 +403,15 @@ Partial Public Class mFrmSYOHN_SELECT
                         txt登録日付F.MaxLength = gudt項目Data(j).mintNnsMaxByte
                         txt登録日付T.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
-                        txt登録日付F.Tag = 5
-                        txt登録日付T.Tag = 5
+                        txt登録日付F.Tag = C_登録日付
+                        txt登録日付T.Tag = C_登録日付
                         If intStartLine > txt登録日付F.Top Then intStartLine = txt登録日付F.Top
                         If intEndLine < (txt登録日付F.Top + txt登録日付F.Height) Then intEndLine = (txt登録日付F.Top + txt登録日付F.Height)
                     Else
 
                     End If
 
-                Case 6                  '棚番号From-To
+                Case C_棚番号              '棚番号From-To
                     If gudt項目Data(j).mintFlag = 1 Then
 
                         lbl棚番号.Left = gudt項目Data(j).mintPosX                                   '棚番号ラベルX軸
@@ -458,15 +458,15 @@ Partial Public Class mFrmSYOHN_SELECT
                         txt棚番号T.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
 
-                        txt棚番号F.Tag = 6
-                        txt棚番号T.Tag = 6
+                        txt棚番号F.Tag = C_棚番号
+                        txt棚番号T.Tag = C_棚番号
                         If intStartLine > txt棚番号F.Top Then intStartLine = txt棚番号F.Top
                         If intEndLine < (txt棚番号F.Top + txt棚番号F.Height) Then intEndLine = (txt棚番号F.Top + txt棚番号F.Height)
                     Else
 
                     End If
 
-                Case 7                  '商品名
+                Case C_商品名              '商品名
                     If gudt項目Data(j).mintFlag = 1 Then
                         lbl商品名.Left = gudt項目Data(j).mintPosX                                   '商品名ラベルX軸
                         txt商品名.Left = gudt項目Data(j).mintPosX + C_Left_FrTx                    '商品名テキストX軸
@@ -497,14 +497,14 @@ Partial Public Class mFrmSYOHN_SELECT
                         txt商品名.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
                         txt商品名.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
-                        txt商品名.Tag = 7
+                        txt商品名.Tag = C_商品名
                         If intStartLine > txt商品名.Top Then intStartLine = txt商品名.Top
                         If intEndLine < (txt商品名.Top + txt商品名.Height) Then intEndLine = (txt商品名.Top + txt商品名.Height)
                     Else
 
                     End If
 
-                Case 8                  '商品番号
+                Case C_商品番号             '商品番号
                     If gudt項目Data(j).mintFlag = 1 Then
                         lbl商品番号.Left = gudt項目Data(j).mintPosX                                 '商品番号ラベルX軸
                         txt商品番号.Left = gudt項目Data(j).mintPosX + C_Left_FrTx                  '商品番号テキストX軸
@@ -536,14 +536,14 @@ Partial Public Class mFrmSYOHN_SELECT
                         txt商品番号.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
                         txt商品番号.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
-                        txt商品番号.Tag = 8
+                        txt商品番号.Tag = C_商品番号
                         If intStartLine > txt商品番号.Top Then intStartLine = txt商品番号.Top
                         If intEndLine < (txt商品番号.Top + txt商品番号.Height) Then intEndLine = (txt商品番号.Top + txt商品番号.Height)
                     Else
 
                     End If
 
-                Case 9                  '価格From-To
+                Case C_価格               '価格From-To
                     If gudt項目Data(j).mintFlag = 1 Then
 
                         pnl価格.Left = gudt項目Data(j).mintPosX                                                 '価格ラベルX軸
@@ -595,15 +595,15 @@ Partial Public Class mFrmSYOHN_SELECT
                         txt価格T.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
 
-                        txt価格F.Tag = 9
-                        txt価格T.Tag = 9
+                        txt価格F.Tag = C_価格
+                        txt価格T.Tag = C_価格
                         If intStartLine > txt価格F.Top Then intStartLine = txt価格F.Top
                         If intEndLine < (txt価格F.Top + txt価格F.Height) Then intEndLine = (txt価格F.Top + txt価格F.Height)
                     Else
 
                     End If
 
-                Case 10                  'レポートFrom-To
+                Case C_レポート              'レポートFrom-To
                     If gudt項目Data(j).mintFlag = 1 Then
 
                         lblレポート.Left = gudt項目Data(j).mintPosX                                    'レポートラベルX軸
@@ -649,8 +649,6 @@ Partial Public Class mFrmSYOHN_SELECT
                         txtレポートF.MaxLength = gudt項目Data(j).mintNnsMaxByte
                         txtレポートT.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
-                        ' The report row's Tag comes from C_レポート, not from the literal Case number
-                        ' that the other rows use.
                         txtレポートF.Tag = C_レポート
                         txtレポートT.Tag = C_レポート
                         If intStartLine > txtレポートF.Top Then intStartLine = txtレポートF.Top
@@ -659,7 +657,7 @@ Partial Public Class mFrmSYOHN_SELECT
 
                     End If
 
-                Case 11                  '仕入れ先
+                Case C_仕入先               '仕入れ先
                     If gudt項目Data(j).mintFlag = 1 Then    'DISP_NOが11で登録されてる
                         ' The supplier controls take the To-column offsets shifted left by 424.
                         ' The name label sits 48 to the right of the code box. This row does not
@@ -696,7 +694,7 @@ Partial Public Class mFrmSYOHN_SELECT
                         txtSiire_CD.NnsMaxByte = gudt項目Data(j).mintNnsMaxByte
                         txtSiire_CD.MaxLength = gudt項目Data(j).mintNnsMaxByte
 
-                        txtSiire_CD.Tag = 11
+                        txtSiire_CD.Tag = C_仕入先
                     Else
                         ' The supplier row is the only one that changes a form value when its flag
                         ' is not 1.

@@ -238,12 +238,11 @@ Partial Public Class mFrmSYOHN_SELECT
         End With
 
         '-- 部門-Toにもコピーする見出しの場合（初期表示のみ） --
-        If txt部門T.Visible AndAlso (0 < fncCheck_CLng(txt部門F.Text)) AndAlso (gudt項目Data(2).mintCopyFlag = 1) AndAlso (gudt項目Data(2).mlngInitTo = fncCheck_CLng(txt部門T.Text)) Then
+        If txt部門T.Visible AndAlso (0 < fncCheck_CLng(txt部門F.Text)) AndAlso (gudt項目Data(C_部門).mintCopyFlag = 1) AndAlso (gudt項目Data(C_部門).mlngInitTo = fncCheck_CLng(txt部門T.Text)) Then
 
             ' The copy happens only when all of these hold: To is visible, From has a
-            ' fncCheck_CLng value above zero, item 2 has mintCopyFlag 1, and To still equals its
-            ' mlngInitTo. Once the user changes To, it is no longer overwritten. Index 2 belongs
-            ' to 部門.
+            ' fncCheck_CLng value above zero, the 部門 item has mintCopyFlag 1, and To still equals
+            ' its mlngInitTo. Once the user changes To, it is no longer overwritten.
             txt部門T.Text = txt部門F.Text
 
         End If
@@ -333,9 +332,9 @@ Partial Public Class mFrmSYOHN_SELECT
         End With
 
         '-- メーカー-Toにもコピーする見出しの場合（初期表示のみ） --
-        If txtメーカーT.Visible AndAlso (0 < fncCheck_CLng(txtメーカーF.Text)) AndAlso (gudt項目Data(3).mintCopyFlag = 1) AndAlso (gudt項目Data(3).mlngInitTo = fncCheck_CLng(txtメーカーT.Text)) Then
+        If txtメーカーT.Visible AndAlso (0 < fncCheck_CLng(txtメーカーF.Text)) AndAlso (gudt項目Data(C_メーカー).mintCopyFlag = 1) AndAlso (gudt項目Data(C_メーカー).mlngInitTo = fncCheck_CLng(txtメーカーT.Text)) Then
 
-            ' This follows the same copy rule as 部門, using item index 3.
+            ' This follows the same copy rule as 部門.
             txtメーカーT.Text = txtメーカーF.Text
 
         End If
@@ -421,9 +420,9 @@ Partial Public Class mFrmSYOHN_SELECT
         End With
 
         '-- クラス-Toにもコピーする見出しの場合（初期表示のみ） --
-        If txtクラスT.Visible AndAlso (0 < fncCheck_CLng(txtクラスF.Text)) AndAlso (gudt項目Data(4).mintCopyFlag = 1) AndAlso (gudt項目Data(4).mlngInitTo = fncCheck_CLng(txtクラスT.Text)) Then
+        If txtクラスT.Visible AndAlso (0 < fncCheck_CLng(txtクラスF.Text)) AndAlso (gudt項目Data(C_クラス).mintCopyFlag = 1) AndAlso (gudt項目Data(C_クラス).mlngInitTo = fncCheck_CLng(txtクラスT.Text)) Then
 
-            ' This follows the same copy rule as 部門, using item index 4.
+            ' This follows the same copy rule as 部門.
             txtクラスT.Text = txtクラスF.Text
 
         End If
@@ -481,9 +480,9 @@ Partial Public Class mFrmSYOHN_SELECT
     '*******************************************************************************
     Private Sub txt登録日付F_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt登録日付F.LostFocus
         '-- 登録日付-Toにもコピーする見出しの場合（初期表示のみ） --
-        If txt登録日付T.Visible AndAlso (0 < fncCheck_CLng(txt登録日付F.Text)) AndAlso (gudt項目Data(5).mintCopyFlag = 1) AndAlso (gudt項目Data(5).mlngInitTo = fncCheck_CLng(txt登録日付T.Text)) Then
+        If txt登録日付T.Visible AndAlso (0 < fncCheck_CLng(txt登録日付F.Text)) AndAlso (gudt項目Data(C_登録日付).mintCopyFlag = 1) AndAlso (gudt項目Data(C_登録日付).mlngInitTo = fncCheck_CLng(txt登録日付T.Text)) Then
 
-            ' This follows the same copy rule as 部門, using item index 5.
+            ' This follows the same copy rule as 部門.
             txt登録日付T.Text = txt登録日付F.Text
 
         End If
@@ -502,9 +501,9 @@ Partial Public Class mFrmSYOHN_SELECT
     '*******************************************************************************
     Private Sub txt棚番号F_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt棚番号F.LostFocus
         '-- 棚番号-Toにもコピーする見出しの場合（初期表示のみ） --
-        If txt棚番号T.Visible AndAlso (0 < fncCheck_CLng(txt棚番号F.Text)) AndAlso (gudt項目Data(6).mintCopyFlag = 1) AndAlso (gudt項目Data(6).mlngInitTo = fncCheck_CLng(txt棚番号T.Text)) Then
+        If txt棚番号T.Visible AndAlso (0 < fncCheck_CLng(txt棚番号F.Text)) AndAlso (gudt項目Data(C_棚番号).mintCopyFlag = 1) AndAlso (gudt項目Data(C_棚番号).mlngInitTo = fncCheck_CLng(txt棚番号T.Text)) Then
 
-            ' This follows the same copy rule as 部門, using item index 6.
+            ' This follows the same copy rule as 部門.
             txt棚番号T.Text = txt棚番号F.Text
 
         End If
@@ -524,9 +523,9 @@ Partial Public Class mFrmSYOHN_SELECT
     Private Sub txt価格F_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt価格F.LostFocus
 
         '-- 価格-Toにもコピーする見出しの場合（初期表示のみ） --
-        If txt価格T.Visible AndAlso (0 < fncCheck_CLng(txt価格F.Text)) AndAlso (gudt項目Data(9).mintCopyFlag = 1) AndAlso (gudt項目Data(9).mlngInitTo = fncCheck_CLng(txt価格T.Text)) Then
+        If txt価格T.Visible AndAlso (0 < fncCheck_CLng(txt価格F.Text)) AndAlso (gudt項目Data(C_価格).mintCopyFlag = 1) AndAlso (gudt項目Data(C_価格).mlngInitTo = fncCheck_CLng(txt価格T.Text)) Then
 
-            ' This follows the same copy rule as 部門, using item index 9.
+            ' This follows the same copy rule as 部門.
             txt価格T.Text = txt価格F.Text
 
         End If

@@ -430,7 +430,7 @@ Partial Public Class mFrmSYOHN_SELECT
         ' Each picker is loaded, sorted and bound only when its item flag is C_有効 (1). The order
         ' matters: load, then sort, then bind. Binding before the sort would leave the combo on
         ' the old, cleared table.
-        If gudt項目Data(C_店舗).mintFlag = (C_有効) Then
+        If gudt項目Data(C_店舗).mintFlag = C_有効 Then
             ' 店名マスタの読み込み
             subGetTenpoNM()
             ' When the sort setting is 1 the list is ordered by name. Otherwise it keeps the order
@@ -444,7 +444,7 @@ Partial Public Class mFrmSYOHN_SELECT
 #End Region
 
 #Region "部門"
-        If gudt項目Data(C_部門).mintFlag = (C_有効) Then
+        If gudt項目Data(C_部門).mintFlag = C_有効 Then
             ' 部門の検索
             subGetBumonNM()
             If gintDispSort_05 = 1 Then
@@ -456,7 +456,7 @@ Partial Public Class mFrmSYOHN_SELECT
 #End Region
 
 #Region "メーカー"
-        If gudt項目Data(C_メーカー).mintFlag = (C_有効) Then
+        If gudt項目Data(C_メーカー).mintFlag = C_有効 Then
             ' メーカーの検索
             subGetMakerNM()
             If gintDispSort_09 = 1 Then
@@ -468,8 +468,7 @@ Partial Public Class mFrmSYOHN_SELECT
 #End Region
 
 #Region "クラス"
-        ' Index 4 is C_クラス.
-        If gudt項目Data(4).mintFlag = C_有効 Then
+        If gudt項目Data(C_クラス).mintFlag = C_有効 Then
             ' クラスの検索
             subGetClassNM()
             If gintDispSort_23 = 1 Then
@@ -481,8 +480,7 @@ Partial Public Class mFrmSYOHN_SELECT
 #End Region
 
 #Region "仕入れ"
-        ' Index 11 is C_仕入先.
-        If gudt項目Data(11).mintFlag = C_有効 Then
+        If gudt項目Data(C_仕入先).mintFlag = C_有効 Then
             ' 仕入先の検索
             subGetsiireNM()
             If gintDispSort_08 = 1 Then
