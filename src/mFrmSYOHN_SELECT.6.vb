@@ -403,40 +403,40 @@ Partial Public Class mFrmSYOHN_SELECT
         CntFP.mcntFPintF_FUNC(0) = True
 
         '戻る
-        CntFP.mcntFPintF_FUNC(1) = True
-        CntFP.mcntFPstrL_NAME(1) = "F" & 1
-        CntFP.mcntFPstrB_NAME(1) = "戻る"
-        CntFP.mcntFPcolBColor(1) = Color.LightCoral
-        CntFP.mcntFPcolFColor(1) = Color.Black
+        CntFP.mcntFPintF_FUNC(F終了) = True
+        CntFP.mcntFPstrL_NAME(F終了) = "F" & F終了
+        CntFP.mcntFPstrB_NAME(F終了) = "戻る"
+        CntFP.mcntFPcolBColor(F終了) = Color.LightCoral
+        CntFP.mcntFPcolFColor(F終了) = Color.Black
 
-        CntFP.mcntFPintF_FUNC(3) = True
-        CntFP.mcntFPstrL_NAME(3) = "F" & 3
-        CntFP.mcntFPstrB_NAME(3) = "中止"
-        CntFP.mcntFPcolBColor(3) = Color.LightPink
-        CntFP.mcntFPcolFColor(3) = Color.Red
+        CntFP.mcntFPintF_FUNC(F中止) = True
+        CntFP.mcntFPstrL_NAME(F中止) = "F" & F中止
+        CntFP.mcntFPstrB_NAME(F中止) = "中止"
+        CntFP.mcntFPcolBColor(F中止) = Color.LightPink
+        CntFP.mcntFPcolFColor(F中止) = Color.Red
 
         '全対象
         If mblnMultiSelect = True Then
-            CntFP.mcntFPintF_FUNC(7) = True
-            CntFP.mcntFPstrL_NAME(7) = "F" & 7
-            CntFP.mcntFPstrB_NAME(7) = "全対象"
-            CntFP.mcntFPcolBColor(7) = gcolB変更
-            CntFP.mcntFPcolFColor(7) = gcolF印字
+            CntFP.mcntFPintF_FUNC(F全対象) = True
+            CntFP.mcntFPstrL_NAME(F全対象) = "F" & F全対象
+            CntFP.mcntFPstrB_NAME(F全対象) = "全対象"
+            CntFP.mcntFPcolBColor(F全対象) = gcolB変更
+            CntFP.mcntFPcolFColor(F全対象) = gcolF印字
 
             '全対外
-            CntFP.mcntFPintF_FUNC(8) = True
-            CntFP.mcntFPstrL_NAME(8) = "F" & 8
-            CntFP.mcntFPstrB_NAME(8) = "全対外"
-            CntFP.mcntFPcolBColor(8) = gcolB変更
-            CntFP.mcntFPcolFColor(8) = gcolF削除
+            CntFP.mcntFPintF_FUNC(F全対外) = True
+            CntFP.mcntFPstrL_NAME(F全対外) = "F" & F全対外
+            CntFP.mcntFPstrB_NAME(F全対外) = "全対外"
+            CntFP.mcntFPcolBColor(F全対外) = gcolB変更
+            CntFP.mcntFPcolFColor(F全対外) = gcolF削除
         End If
 
         '検索処理
-        CntFP.mcntFPintF_FUNC(11) = True
-        CntFP.mcntFPstrL_NAME(11) = "F" & 11
-        CntFP.mcntFPstrB_NAME(11) = "検索"
-        CntFP.mcntFPcolBColor(11) = Color.LightGray
-        CntFP.mcntFPcolFColor(11) = Color.Black
+        CntFP.mcntFPintF_FUNC(F検索) = True
+        CntFP.mcntFPstrL_NAME(F検索) = "F" & F検索
+        CntFP.mcntFPstrB_NAME(F検索) = "検索"
+        CntFP.mcntFPcolBColor(F検索) = Color.LightGray
+        CntFP.mcntFPcolFColor(F検索) = Color.Black
 
         ' 商品選択
         CntFP.mcntFPintF_FUNC(F選択) = False
@@ -517,7 +517,7 @@ Partial Public Class mFrmSYOHN_SELECT
 
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
         Select Case e
-            Case 1                             'F1
+            Case F終了                             'F1
 
                 ' The connection is closed only when this dialog opened it.
                 If gblnDBOpen Then
@@ -529,31 +529,31 @@ Partial Public Class mFrmSYOHN_SELECT
 
                 Me.Close()
 
-            Case 3
+            Case F中止
 
                 Call subProc_Cancel()                'キャンセル
 
-            Case 5
+            Case F全選択
 
                 Call subProc_全選択()        '全選択処理
 
-            Case 6
+            Case F全解除
 
                 Call subProc_全解除()         '全解除処理
 
-            Case 8                '全対外
+            Case F全対外                '全対外
 
                 Call subProc_全対外()         '全対外処理
 
-            Case 7         '全対象
+            Case F全対象         '全対象
 
                 Call subProc_全対象()
 
-            Case 11         '検索
+            Case F検索         '検索
 
                 Call subSearch_Syori()         '検索処理
 
-            Case 12            '選択
+            Case F選択            '選択
 
                 Call subOutData_Set()        '引渡し
 

@@ -221,27 +221,27 @@ Partial Public Class mFrmSYOHN_SELECT
             dgvBody.Visible = False
             'Ｆキーの設定
             'Ｆ１
-            Fkey(1) = True
+            Fkey(F終了) = True
             'Ｆ３
-            Fkey(3) = True
+            Fkey(F中止) = True
             'Ｆ５
-            Fkey(5) = False
+            Fkey(F全選択) = False
             'Ｆ６
-            Fkey(6) = False
+            Fkey(F全解除) = False
             ' F7 and F8 are enabled only in multi-select mode.
             If mblnMultiSelect = True Then
                 'Ｆ７
-                Fkey(7) = True
+                Fkey(F全対象) = True
                 'Ｆ８
-                Fkey(8) = True
+                Fkey(F全対外) = True
             Else
                 'Ｆ７
-                Fkey(7) = False
+                Fkey(F全対象) = False
                 'Ｆ８
-                Fkey(8) = False
+                Fkey(F全対外) = False
             End If
             'Ｆ１１
-            Fkey(11) = True
+            Fkey(F検索) = True
             If dgvBody.RowCount > 0 Then
                 ' The select key is enabled only when the grid has rows.
                 Fkey(F選択) = True
@@ -252,26 +252,26 @@ Partial Public Class mFrmSYOHN_SELECT
             dgvBody.Visible = True
             'Ｆキーの設定
             'Ｆ１
-            Fkey(1) = True
+            Fkey(F終了) = True
             'Ｆ３
-            Fkey(3) = True
+            Fkey(F中止) = True
             'Ｆ５
-            Fkey(5) = False
+            Fkey(F全選択) = False
             'Ｆ６
-            Fkey(6) = False
+            Fkey(F全解除) = False
             If mblnMultiSelect = True Then
                 'Ｆ７
-                Fkey(7) = True
+                Fkey(F全対象) = True
                 'Ｆ８
-                Fkey(8) = True
+                Fkey(F全対外) = True
             Else
                 'Ｆ７
-                Fkey(7) = False
+                Fkey(F全対象) = False
                 'Ｆ８
-                Fkey(8) = False
+                Fkey(F全対外) = False
             End If
             'Ｆ１１
-            Fkey(11) = True
+            Fkey(F検索) = True
             If dgvBody.RowCount > 0 Then
                 Fkey(F選択) = True
             Else
