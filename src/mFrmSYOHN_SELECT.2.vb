@@ -53,7 +53,7 @@ Partial Public Class mFrmSYOHN_SELECT
         End With
 
         '取得データを設定
-        txtSiire_CD.Text = Format((CLng(drwRow.Item("CD"))), "####0")
+        txtSiire_CD.Text = Format(CLng(drwRow.Item("CD")), "####0")
         lblSiire_NM.Text = drwRow.Item("NM").ToString()
 
         '次項目にジャンプ
@@ -172,7 +172,7 @@ Partial Public Class mFrmSYOHN_SELECT
         End With
 
         '取得データを設定
-        txt店舗.Text = Format((CLng(drwRow.Item("CD"))), "####0")
+        txt店舗.Text = Format(CLng(drwRow.Item("CD")), "####0")
         lbl店舗名.Text = drwRow.Item("NM").ToString()
 
         '次項目にジャンプ
@@ -301,72 +301,67 @@ Partial Public Class mFrmSYOHN_SELECT
 
     '----------------------------------------------------------------------
     '　機能：文字列を配列に変換する処理（ラジオボタン用）
-    '　引数：ByVal strFkeyData() As String
-    '　　　：ByVal intI As Integer
+    '　引数：ByVal strData() As String
+    '　　　：ByVal intItem As Integer
     '　戻値：なし
     '----------------------------------------------------------------------
-    Private Sub subラジオボタン定義変換処理(ByVal strData() As String, ByVal intI As Integer)
-        Dim intA As Integer
-        intA = intI
+    Private Sub subラジオボタン定義変換処理(ByVal strData() As String, ByVal intItem As Integer)
         ' A defined radio entry needs at least 19 fields (0 to 18).
         If strData.Length > 1 Then
-            gudtラジオボタン項目Data(intA).mintFlag = CInt(strData(1))        '項目指定
-            gudtラジオボタン項目Data(intA).mstrGbxNm = strData(2)             'グループボックス名
-            gudtラジオボタン項目Data(intA).mintRbnFlag1 = CInt(strData(3))    'ラジオボタン(1)表示
-            gudtラジオボタン項目Data(intA).mstrSumNm1 = strData(4)            '項目名称(1)
-            gudtラジオボタン項目Data(intA).mstrRbnNm1 = strData(5)            'ラジオボタン名(1)
-            gudtラジオボタン項目Data(intA).mintRbnFlag2 = CInt(strData(6))    'ラジオボタン(2)表示
-            gudtラジオボタン項目Data(intA).mstrSumNm2 = strData(7)            '項目名称(2)
-            gudtラジオボタン項目Data(intA).mstrRbnNm2 = strData(8)            'ラジオボタン名(2)
-            gudtラジオボタン項目Data(intA).mintRbnFlag3 = CInt(strData(9))    'ラジオボタン(3)表示
-            gudtラジオボタン項目Data(intA).mstrSumNm3 = strData(10)           '項目名称(3)
-            gudtラジオボタン項目Data(intA).mstrRbnNm3 = strData(11)           'ラジオボタン名(3)
-            gudtラジオボタン項目Data(intA).mintRbnFlag4 = CInt(strData(12))   'ラジオボタン(4)表示
-            gudtラジオボタン項目Data(intA).mstrSumNm4 = strData(13)           '項目名称(4)
-            gudtラジオボタン項目Data(intA).mstrRbnNm4 = strData(14)           'ラジオボタン名(4)
-            gudtラジオボタン項目Data(intA).mintLocationX = CInt(strData(15))  '座標(X)
-            gudtラジオボタン項目Data(intA).mintLocationY = CInt(strData(16))  '座標(Y)
-            gudtラジオボタン項目Data(intA).mintSizeWidth = CInt(strData(17))  'サイズ(横幅)
-            gudtラジオボタン項目Data(intA).mintSizeHeight = CInt(strData(18)) 'サイズ(高さ)
+            gudtラジオボタン項目Data(intItem).mintFlag = CInt(strData(1))        '項目指定
+            gudtラジオボタン項目Data(intItem).mstrGbxNm = strData(2)             'グループボックス名
+            gudtラジオボタン項目Data(intItem).mintRbnFlag1 = CInt(strData(3))    'ラジオボタン(1)表示
+            gudtラジオボタン項目Data(intItem).mstrSumNm1 = strData(4)            '項目名称(1)
+            gudtラジオボタン項目Data(intItem).mstrRbnNm1 = strData(5)            'ラジオボタン名(1)
+            gudtラジオボタン項目Data(intItem).mintRbnFlag2 = CInt(strData(6))    'ラジオボタン(2)表示
+            gudtラジオボタン項目Data(intItem).mstrSumNm2 = strData(7)            '項目名称(2)
+            gudtラジオボタン項目Data(intItem).mstrRbnNm2 = strData(8)            'ラジオボタン名(2)
+            gudtラジオボタン項目Data(intItem).mintRbnFlag3 = CInt(strData(9))    'ラジオボタン(3)表示
+            gudtラジオボタン項目Data(intItem).mstrSumNm3 = strData(10)           '項目名称(3)
+            gudtラジオボタン項目Data(intItem).mstrRbnNm3 = strData(11)           'ラジオボタン名(3)
+            gudtラジオボタン項目Data(intItem).mintRbnFlag4 = CInt(strData(12))   'ラジオボタン(4)表示
+            gudtラジオボタン項目Data(intItem).mstrSumNm4 = strData(13)           '項目名称(4)
+            gudtラジオボタン項目Data(intItem).mstrRbnNm4 = strData(14)           'ラジオボタン名(4)
+            gudtラジオボタン項目Data(intItem).mintLocationX = CInt(strData(15))  '座標(X)
+            gudtラジオボタン項目Data(intItem).mintLocationY = CInt(strData(16))  '座標(Y)
+            gudtラジオボタン項目Data(intItem).mintSizeWidth = CInt(strData(17))  'サイズ(横幅)
+            gudtラジオボタン項目Data(intItem).mintSizeHeight = CInt(strData(18)) 'サイズ(高さ)
         Else
-            gudtラジオボタン項目Data(intA).mintFlag = 0
+            gudtラジオボタン項目Data(intItem).mintFlag = 0
         End If
     End Sub
 
     '----------------------------------------------------------------------
     '　機能：文字列を配列に変換する処理
-    '　引数：ByVal strFkeyData() As String
-    '　　　：ByVal intI As Integer
+    '　引数：ByVal strData() As String
+    '　　　：ByVal intItem As Integer
     '　戻値：なし
     '----------------------------------------------------------------------
-    Private Sub sub各項目定義変換処理(ByVal strData() As String, ByVal intI As Integer)
+    Private Sub sub各項目定義変換処理(ByVal strData() As String, ByVal intItem As Integer)
 
-        Dim intA As Integer
-
-        intA = intI
         ' Field 0 is never read. A defined entry must have at least 19 comma-separated fields (0
         ' to 18), or indexing fails.
         If strData.Length > 1 Then
-            gudt項目Data(intA).mstrName = strData(1)                '項目名称
-            gudt項目Data(intA).mintFlag = CInt(strData(2))          '項目指定
-            gudt項目Data(intA).mintKey = CInt(strData(3))           '項目指定
-            gudt項目Data(intA).mintPosX = CInt(strData(4))          '座標(X)
-            gudt項目Data(intA).mintPosY = CInt(strData(5))          '座標(Y)
-            gudt項目Data(intA).mintIndex = CInt(strData(6))         '並び順
-            gudt項目Data(intA).mintTabStop = CInt(strData(7))       'ストップ
-            gudt項目Data(intA).mintHome = CInt(strData(8))          'プレース
-            gudt項目Data(intA).mintOrder = CInt(strData(9))         '出力順
-            gudt項目Data(intA).mintNoteFlag = CInt(strData(10))     '可変注釈
-            gudt項目Data(intA).mstrNoteContents = strData(11)       '固定注釈
-            gudt項目Data(intA).mintToTxtFlag = CInt(strData(12))    'Yon*Byte
-            gudt項目Data(intA).mlngInitFrom = CLng(strData(13))    'Formの初期表示設定
-            gudt項目Data(intA).mlngInitTo = CLng(strData(14))      'Toの初期表示設定
-            gudt項目Data(intA).mintNnsMaxByte = CInt(strData(15))  'NNSテキスト
-            gudt項目Data(intA).mintCopyFlag = CInt(strData(16))    '複写クリアー
-            gudt項目Data(intA).mstrMemo1 = strData(17)             'メモ1　未使用
-            gudt項目Data(intA).mstrMemo2 = strData(18)             'メモ2　未使用
+            gudt項目Data(intItem).mstrName = strData(1)                '項目名称
+            gudt項目Data(intItem).mintFlag = CInt(strData(2))          '項目指定
+            gudt項目Data(intItem).mintKey = CInt(strData(3))           '項目指定
+            gudt項目Data(intItem).mintPosX = CInt(strData(4))          '座標(X)
+            gudt項目Data(intItem).mintPosY = CInt(strData(5))          '座標(Y)
+            gudt項目Data(intItem).mintIndex = CInt(strData(6))         '並び順
+            gudt項目Data(intItem).mintTabStop = CInt(strData(7))       'ストップ
+            gudt項目Data(intItem).mintHome = CInt(strData(8))          'プレース
+            gudt項目Data(intItem).mintOrder = CInt(strData(9))         '出力順
+            gudt項目Data(intItem).mintNoteFlag = CInt(strData(10))     '可変注釈
+            gudt項目Data(intItem).mstrNoteContents = strData(11)       '固定注釈
+            gudt項目Data(intItem).mintToTxtFlag = CInt(strData(12))    'Yon*Byte
+            gudt項目Data(intItem).mlngInitFrom = CLng(strData(13))    'Formの初期表示設定
+            gudt項目Data(intItem).mlngInitTo = CLng(strData(14))      'Toの初期表示設定
+            gudt項目Data(intItem).mintNnsMaxByte = CInt(strData(15))  'NNSテキスト
+            gudt項目Data(intItem).mintCopyFlag = CInt(strData(16))    '複写クリアー
+            gudt項目Data(intItem).mstrMemo1 = strData(17)             'メモ1　未使用
+            gudt項目Data(intItem).mstrMemo2 = strData(18)             'メモ2　未使用
         Else
-            gudt項目Data(intA).mintFlag = 0
+            gudt項目Data(intItem).mintFlag = 0
         End If
 
     End Sub

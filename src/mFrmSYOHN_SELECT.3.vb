@@ -93,7 +93,7 @@ Partial Public Class mFrmSYOHN_SELECT
                             txt店舗.Enabled = True                                                      '入力店舗が各店舗以外の場合は非活性にする
                             cbo店舗.Enabled = True
                             lbl店舗名.Enabled = True
-                            txt店舗.Text = CStr(0)
+                            txt店舗.Text = "0"
                         Else
                             txt店舗.Text = CStr(mintInTENPO)                                   '入力店舗が各店舗の場合は自店にする
                             ' The lost-focus handler is called directly to fill the store name for

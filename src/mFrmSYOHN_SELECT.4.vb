@@ -109,7 +109,6 @@ Partial Public Class mFrmSYOHN_SELECT
 
         gobjCommDB.pfcCSV_Write_Main()
 
-        Dim stRESULT_STR As String = gobjCommDB.mstrCSV_Write_File_Name     'ファイル名
         Dim INTRESULT As Integer = gobjCommDB.mintCSV_Write_Status     '書出し状況
         ' Only status 0 goes on to write. The other codes only show a message.
         Select Case INTRESULT

@@ -366,7 +366,7 @@ Partial Public Class mFrmSYOHN_SELECT
             lbl店舗名.Visible = False
             txt店舗.Visible = False
             cbo店舗.Visible = False
-            txt店舗.Text = CStr(0)
+            txt店舗.Text = "0"
         End If
 
         ' Slots 1 to 12 are all given handlers by the loop below, so each slot in that range must

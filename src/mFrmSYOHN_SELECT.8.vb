@@ -99,15 +99,14 @@ Partial Public Class mFrmSYOHN_SELECT
         'レポートＳＱＬ作成
         If gudt項目Data(C_レポート).mintFlag = I入力チェックフラグ.I未入力は不可 Then
             If gudt項目Data(C_レポート).mintToTxtFlag = I入力チェックフラグ.I未入力は不可 Then
-                ' Comparing to Nothing compares to 0, so the default 0 to 9999 range adds no
-                ' condition.
-                If CInt(txtレポートF.Text) = Nothing And CInt(txtレポートT.Text) = 9999 Then
+                ' The default 0 to 9999 range adds no condition.
+                If CInt(txtレポートF.Text) = 0 And CInt(txtレポートT.Text) = 9999 Then
                 Else
                     mstrSQL_Where = mstrSQL_Where & "  AND  A.REPOT BETWEEN " & CInt(txtレポートF.Text) & " AND " & CInt(txtレポートT.Text)
                 End If
             Else
                 ' A report value of 0 means no filter.
-                If CInt(txtレポートF.Text) <> Nothing Then
+                If CInt(txtレポートF.Text) <> 0 Then
                     mstrSQL_Where = mstrSQL_Where & "  AND  A.REPOT = " & CInt(txtレポートF.Text)
                 End If
             End If
@@ -118,7 +117,7 @@ Partial Public Class mFrmSYOHN_SELECT
 
         mintSiire_CD = CInt(txtSiire_CD.Text)
         ' Supplier 0 means no filter. The code is kept in mintSiire_CD for later use.
-        If mintSiire_CD <> Nothing Then
+        If mintSiire_CD <> 0 Then
             mstrSQL_Where = mstrSQL_Where & "  AND  A.SIIRE = " & mintSiire_CD
         End If
 
@@ -382,9 +381,7 @@ Partial Public Class mFrmSYOHN_SELECT
             dgvBody.DataSource = mDBTable
             dgvBody.Focus()
             fcGet_Exec = True
-            Exit Function
         End If
-        Exit Function
     End Function
 #End Region
 #Region "ダブルクリック処理"

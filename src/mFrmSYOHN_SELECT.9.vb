@@ -190,11 +190,9 @@ Partial Public Class mFrmSYOHN_SELECT
     'TextBox KeyDownイベント
     '********************************************************************************
     Private Sub txtSiire_CD_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSiire_CD.KeyDown
-        Dim Master As Integer
         If e.KeyCode = Keys.Home Then
             ' Homeキーを押したらマスター参照
-            Master = 8
-            Call subHome_Key_Down(Master)
+            Call subHome_Key_Down(8)
             ' Both fields are rewritten from mintSiire_CD and mstrSiire_NM after the call
             ' returns, whether or not a new supplier was chosen; a zero code shows as "0".
             txtSiire_CD.Text = Format(mintSiire_CD)

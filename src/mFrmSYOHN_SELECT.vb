@@ -142,8 +142,6 @@ Partial Public Class mFrmSYOHN_SELECT
     Public Sub subGetTenpoNM()
         Dim pcls As New clsTENPO.mclsTENPO
         Dim prmKey(0) As DataColumn
-        Dim strWhere As String = ""
-        Dim dtbwk As DataTable
 
         ' If the table already has columns, it counts as loaded and is not read again. A second
         ' opening of the dialog reuses the rows from the first.
@@ -180,8 +178,6 @@ Partial Public Class mFrmSYOHN_SELECT
 
         subメモ設定(Control_Num)
         ' ---- メモ設定 end ------------------------------------
-
-        Exit Sub
     End Sub
 
 
@@ -191,25 +187,19 @@ Partial Public Class mFrmSYOHN_SELECT
 
         Me.mconCONTROL = Me.ActiveControl
         ' ---- メモ削除 end ------------------------------------
-
-        Exit Sub
     End Sub
 
     Private Sub subメモ設定(ByVal intTag As Integer)
         ' ---- メモ設定 start ----------------------------------
-        Dim lngTag As Integer = 0
-        lngTag = intTag
 
         ' This throws if intTag is outside the bounds of gudt項目Data.
-        Me.lblMemo1.Text = gudt項目Data(lngTag).mstrMemo1
+        Me.lblMemo1.Text = gudt項目Data(intTag).mstrMemo1
         ' ---- メモ設定 end ------------------------------------
     End Sub
 
     Private Sub subGetBumonNM()
         Dim pcls As New clsBUMON.mclsBUMON
         Dim prmKey(0) As DataColumn
-        Dim strWhere As String = ""
-        Dim dtbwk As DataTable
 
         With gdtbBumon
             ' This has the same load-once guard as subGetTenpoNM. The same guard also appears in
@@ -232,8 +222,6 @@ Partial Public Class mFrmSYOHN_SELECT
     Private Sub subGetMakerNM()
         Dim pcls As New clsMAKER.mclsMAKER
         Dim prmKey(0) As DataColumn
-        Dim strWhere As String = ""
-        Dim dtbwk As DataTable
 
         With gdtbMaker
             If .Columns.Count <> 0 Then Return
@@ -254,8 +242,6 @@ Partial Public Class mFrmSYOHN_SELECT
     Private Sub subGetClassNM()
         Dim pcls As New clsCLASS.mclsCLASS
         Dim prmKey(0) As DataColumn
-        Dim strWhere As String = ""
-        Dim dtbwk As DataTable
 
         With gdtbClass
             If .Columns.Count <> 0 Then Return
@@ -278,8 +264,6 @@ Partial Public Class mFrmSYOHN_SELECT
     Private Sub subGetsiireNM()
         Dim pcls As New clsSIIRE.mclsSIIRE
         Dim prmKey(0) As DataColumn
-        Dim strWhere As String = ""
-        Dim dtbwk As DataTable
 
         With gdtbSiire
             If .Columns.Count <> 0 Then Return
