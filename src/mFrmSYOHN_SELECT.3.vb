@@ -33,17 +33,15 @@ Partial Public Class mFrmSYOHN_SELECT
         ' 780, above any expected top, and the end begins at 0.
         intStartLine = 780                          'テキストボックス位置(初期値)の取得
         intEndLine = 0                              'テキストボックス位置(初期値)の取得
-        Dim i As Integer
         Dim j As Integer
 
         ' The bound is mintMax_項目 / 2, and with Option Strict Off "/" divides as a Double. The
         ' result becomes the Integer bound by rounding half to even, so a count of 23 gives 11.5,
         ' which rounds to 12, and a count of 21 gives 10.5, which rounds to 10. Only values 1 to
-        ' 11 of i match a Case below, so any higher i lays out nothing.
-        For i = 1 To mintMax_項目 / 2
+        ' 11 of j match a Case below, so any higher j lays out nothing.
+        For j = 1 To mintMax_項目 / 2
             ' Entry 0 of gudt項目Data holds the header title read above, so rows start at index 1.
-            j = i
-            Select Case i
+            Select Case j
                 Case C_店舗               '店舗
                     ' A row is laid out only when mintFlag is 1. Any other value skips it
                     ' entirely, so its controls keep whatever Visible, Enabled and position they
@@ -705,10 +703,9 @@ Partial Public Class mFrmSYOHN_SELECT
 
         Next
 
-        ' Only the first entry of gudtラジオボタン項目Data is used. The pass for i = 2 does nothing.
-        For i = 1 To 2
-            j = i
-            If i = 1 Then
+        ' Only the first entry of gudtラジオボタン項目Data is used. The pass for j = 2 does nothing.
+        For j = 1 To 2
+            If j = 1 Then
                 If gudtラジオボタン項目Data(j).mintFlag = 1 Then
                     ' The search-method group is shown only when its flag is 1. Otherwise it keeps
                     ' its earlier state and does not count toward the header height.
