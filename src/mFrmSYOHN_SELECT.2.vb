@@ -62,29 +62,29 @@ Partial Public Class mFrmSYOHN_SELECT
     End Sub
 
     '***************************************************************************
-    'NAME         : txtSiire_To_LostFocus
-    'Discription  : テキストボックスから離れた時、P_ZTCM0112をコールして該当する店舗の名称を表示
+    'NAME         : txtSiire_CD_LostFocus
+    'Discription  : テキストボックスから離れた時、P_ZTCM0112をコールして該当する仕入先の名称を表示
     'Parameter    :
     '           sender : Proc呼び出し元を表す引数
     '           e : イベントを表すオブジェクト
     'Return       :
     '***************************************************************************
-    Private Sub txtSiire_To_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSiire_CD.LostFocus
+    Private Sub txtSiire_CD_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSiire_CD.LostFocus
 
-        Dim lngSiire_CD As Integer
-        Dim Flg_Chk As Boolean
+        Dim intSiire_CD As Integer
+        Dim blnExist As Boolean
 
         ' An empty box keeps the focus, so the field cannot be left blank.
-        If txtSiire_CD.Text = Nothing Then                      '店舗のTBが空白ならフォーカスセット
+        If txtSiire_CD.Text = Nothing Then                      '仕入先のTBが空白ならフォーカスセット
             txtSiire_CD.Focus()
             Exit Sub
         End If
 
         ' The text is converted implicitly, so it must be numeric.
-        lngSiire_CD = txtSiire_CD.Text
+        intSiire_CD = txtSiire_CD.Text
 
         ' Code 0 means no supplier: the name is cleared without a lookup.
-        If lngSiire_CD = 0 Then                                 'ゼロは処理をしない
+        If intSiire_CD = 0 Then                                 'ゼロは処理をしない
             lblSiire_NM.Text = ""
             Exit Sub
         End If
@@ -93,12 +93,12 @@ Partial Public Class mFrmSYOHN_SELECT
         ReDim gobjSIIRE.mudtSIIRE(0)
         With gobjSIIRE
             .mudtSIIRE(0).mintKAISYA = gintIni会社                  '会社CD
-            .mudtSIIRE(0).mintCD = lngSiire_CD                   '仕入先CD
+            .mudtSIIRE(0).mintCD = intSiire_CD                   '仕入先CD
 
             ' True means a matching record was found.
-            Flg_Chk = gobjSIIRE.fnc仕入先_get                           'エラーならレコード無し
+            blnExist = gobjSIIRE.fnc仕入先_get                           'エラーならレコード無し
 
-            If Flg_Chk = True Then                                  'レコードがある場合
+            If blnExist = True Then                                  'レコードがある場合
                 lblSiire_NM.Text = .mudtSIIRE(0).mstrNM              '仕入先名称
             Else
                 lblSiire_NM.Text = Nothing                           'レコード無しの場合

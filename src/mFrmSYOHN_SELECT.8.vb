@@ -34,26 +34,26 @@ Partial Public Class mFrmSYOHN_SELECT
         ' 部門, メーカー and クラス are read with Val, as their boxes' LostFocus reads them. For the
         ' other boxes CInt throws on non-numeric text, and no handler exists in this method.
         Dim intBumonFrom As Integer = CInt(Val(txt部門F.Text))
-        Dim intBumonToo As Integer = CInt(Val(txt部門T.Text))
+        Dim intBumonTo As Integer = CInt(Val(txt部門T.Text))
         Dim intMakerFrom As Integer = CInt(Val(txtメーカーF.Text))
-        Dim intMakerToo As Integer = CInt(Val(txtメーカーT.Text))
+        Dim intMakerTo As Integer = CInt(Val(txtメーカーT.Text))
         Dim intClassFrom As Integer = CInt(Val(txtクラスF.Text))
-        Dim intClassToo As Integer = CInt(Val(txtクラスT.Text))
+        Dim intClassTo As Integer = CInt(Val(txtクラスT.Text))
         ' Slashes are removed so that SETDATE is compared as an 8-digit integer. The defaults
         ' become 0 and 99999999.
         Dim intDateFrom As Integer = CInt(Replace(txt登録日付F.Text, "/", ""))
-        Dim intDateToo As Integer = CInt(Replace(txt登録日付T.Text, "/", ""))
+        Dim intDateTo As Integer = CInt(Replace(txt登録日付T.Text, "/", ""))
         Dim intRackFrom As Integer = CInt(txt棚番号F.Text)
-        Dim intRackToo As Integer = CInt(txt棚番号T.Text)
+        Dim intRackTo As Integer = CInt(txt棚番号T.Text)
 
         ' Val yields 0 for non-numeric text, so a bad store code searches store 0 instead of
         ' failing.
         mstrSQL_Where = mstrSQL_Where & "  AND  A.TENPO  = " & CInt(Val(txt店舗.Text))
-        mstrSQL_Where = mstrSQL_Where & "  AND  A.BUMON   BETWEEN " & intBumonFrom & " AND " & intBumonToo
-        mstrSQL_Where = mstrSQL_Where & "  AND  A.MAKER   BETWEEN " & intMakerFrom & " AND " & intMakerToo
-        mstrSQL_Where = mstrSQL_Where & "  AND  A.CLASS   BETWEEN " & intClassFrom & " AND " & intClassToo
-        mstrSQL_Where = mstrSQL_Where & "  AND  A.SETDATE BETWEEN " & intDateFrom & " AND " & intDateToo
-        mstrSQL_Where = mstrSQL_Where & "  AND  A.TANABAN BETWEEN " & intRackFrom & " AND " & intRackToo
+        mstrSQL_Where = mstrSQL_Where & "  AND  A.BUMON   BETWEEN " & intBumonFrom & " AND " & intBumonTo
+        mstrSQL_Where = mstrSQL_Where & "  AND  A.MAKER   BETWEEN " & intMakerFrom & " AND " & intMakerTo
+        mstrSQL_Where = mstrSQL_Where & "  AND  A.CLASS   BETWEEN " & intClassFrom & " AND " & intClassTo
+        mstrSQL_Where = mstrSQL_Where & "  AND  A.SETDATE BETWEEN " & intDateFrom & " AND " & intDateTo
+        mstrSQL_Where = mstrSQL_Where & "  AND  A.TANABAN BETWEEN " & intRackFrom & " AND " & intRackTo
 
         '価格ＳＱＬ作成
         If pnl価格.Visible = True Then
@@ -385,7 +385,7 @@ Partial Public Class mFrmSYOHN_SELECT
     End Function
 #End Region
 #Region "ダブルクリック処理"
-    Private Sub dgvbody_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvBody.CellDoubleClick
+    Private Sub dgvBody_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvBody.CellDoubleClick
         subOutData_Set()
         ' Multi-select only collects here, and the dialog stays open.
         If mblnMultiSelect = False Then
@@ -400,7 +400,7 @@ Partial Public Class mFrmSYOHN_SELECT
     End Sub
 #End Region
 #Region "ボディクリック処理"
-    Private Sub dgvSIRKRT_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvBody.CellContentClick
+    Private Sub dgvBody_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvBody.CellContentClick
         ' Only clicks in column 0 trigger collection.
         If e.ColumnIndex = 0 Then
             subOutData_Set()
