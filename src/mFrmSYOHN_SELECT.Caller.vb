@@ -56,8 +56,8 @@ Partial Public Class mFrmSYOHN_SELECT
     End Sub
 
     ''' <summary>
-    ''' Closes the shared connection passed in through CommDB, so callers cannot keep using it after
-    ''' this dialog closes. Nothing is closed unless gblnDBOpen is True.
+    ''' Closes the connection only when this dialog opened it itself (gblnDBOpen True); a connection
+    ''' passed in through CommDB stays open for the caller.
     ''' </summary>
     Private Sub mFrmSYOHN_SELECT_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If gblnDBOpen = True Then
