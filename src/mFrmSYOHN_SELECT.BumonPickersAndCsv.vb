@@ -1,6 +1,5 @@
 Imports NnsTextBox.NnsTextBox
 Partial Public Class mFrmSYOHN_SELECT
-    Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -4,7 +4,6 @@ Option Explicit On
 Imports System.Xml.Serialization
 
 Partial Public Class mFrmSYOHN_SELECT
-    Inherits System.Windows.Forms.Form
 
     Public WithEvents rbn定価 As System.Windows.Forms.RadioButton
     Public WithEvents rbn売単価 As System.Windows.Forms.RadioButton

@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Partial Public Class mFrmSYOHN_SELECT
-    Inherits System.Windows.Forms.Form
 
 #Region "項目Structureを定義"
     ' *********************************************************************************

@@ -1,5 +1,4 @@
 Partial Class mFrmSYOHN_SELECT
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents lblTITLE As System.Windows.Forms.Label
     Friend WithEvents dgvBody As System.Windows.Forms.DataGridView

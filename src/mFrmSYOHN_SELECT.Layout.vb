@@ -18,7 +18,6 @@ Imports WelvolorTextBox.WelvolorFunctionTextBoxAction
 Imports ModSYOHN_SELECT_Main
 
 Partial Public Class mFrmSYOHN_SELECT
-    Inherits System.Windows.Forms.Form
 
     '************************************************************************
     ' 名称    : 画面表示処理

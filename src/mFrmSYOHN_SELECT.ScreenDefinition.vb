@@ -6,8 +6,6 @@ Imports NnsTextBox
 
 Partial Public Class mFrmSYOHN_SELECT
 
-    Inherits System.Windows.Forms.Form
-
     '画面Xml定義用
 
     Private WithEvents lblSiire_NM As System.Windows.Forms.Label

@@ -1,6 +1,5 @@
 Imports System.Data.OracleClient
 Partial Public Class mFrmSYOHN_SELECT
-    Inherits System.Windows.Forms.Form
 #Region "抽出処理"
     Private Sub subSearch_Syori()
         Dim strError As String

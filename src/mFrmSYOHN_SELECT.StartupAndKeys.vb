@@ -1,5 +1,4 @@
 Partial Public Class mFrmSYOHN_SELECT
-    Inherits System.Windows.Forms.Form
 
 #Region "起動処理"
 
@@ -562,7 +561,6 @@ Partial Public Class mFrmSYOHN_SELECT
                 Me.Close()
 
         End Select
-        e = 0
     End Sub
 
 #End Region

@@ -1,5 +1,4 @@
 Partial Public Class mFrmSYOHN_SELECT
-    Inherits System.Windows.Forms.Form
 
 #Region "Controls"
 

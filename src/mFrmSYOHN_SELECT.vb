@@ -1,6 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class mFrmSYOHN_SELECT
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' The pickers are filled from the master tables gdtbTenpo, gdtbBumon, gdtbMaker, gdtbClass and
